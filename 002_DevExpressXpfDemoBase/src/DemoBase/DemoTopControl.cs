@@ -1,0 +1,12 @@
+using System.Windows;
+
+namespace DevExpress.Xpf.DemoBase.DemoBase {
+	/// <summary>
+	/// Styled part with no behavior of its own beyond its template.
+	/// </summary>
+	public class DemoTopControl : DemoBasePartControl {
+		public DemoTopControl() {
+			DefaultStyleKey = typeof(DemoTopControl);
+		}
+	}
+}
