@@ -580,7 +580,7 @@ Partial Class Form1
         '
         Me.Quicksc.EnableRaisingEvents = True
         Me.Quicksc.IncludeSubdirectories = True
-        Me.Quicksc.Path = "C:\Windows"
+        Me.Quicksc.Path = Environment.GetFolderPath(Environment.SpecialFolder.Windows)
         Me.Quicksc.SynchronizingObject = Me
         '
         'FolderBrowserDialog1
