@@ -732,6 +732,7 @@ namespace WindowsFormsApplication1
                     }
                 }
             }
+            ComboBox1.SelectedIndex = -1; // so that 0 is a change even when Smart Scan was already selected
             ComboBox1.SelectedIndex = 0;
         }
 
