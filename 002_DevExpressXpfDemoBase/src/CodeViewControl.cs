@@ -38,7 +38,7 @@ namespace DevExpress.Xpf.DemoBase {
 			Type ownerType = typeof(CodeViewControl);
 			// Changing either the text or the language rebuilds the whole document.
 			CodeTextProperty = DependencyProperty.Register("CodeText", typeof(string), ownerType, new PropertyMetadata(string.Empty, (d, e) => ((CodeViewControl)d).RaiseCodeTextChanged(e)));
-			CodeLanguageProperty = DependencyProperty.Register("CodeLanguage", typeof(DemoBase.Helpers.CodeLanguage), ownerType, new PropertyMetadata(DemoBase.Helpers.CodeLanguage.Plain, (d, e) => ((CodeViewControl)d).RaiseCodeLanguageChanged(e)));
+			CodeLanguageProperty = DependencyProperty.Register("CodeLanguage", typeof(Helpers.CodeLanguage), ownerType, new PropertyMetadata(Helpers.CodeLanguage.Plain, (d, e) => ((CodeViewControl)d).RaiseCodeLanguageChanged(e)));
 		}
 
 		public CodeViewControl() {

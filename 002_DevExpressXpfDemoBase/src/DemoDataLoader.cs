@@ -8,7 +8,7 @@ namespace DevExpress.Xpf.DemoBase {
     using DevExpress.DemoData;
     using DevExpress.DemoData.Helpers;
     using DevExpress.Xpf.DemoBase.Helpers;
-    using DataClasses = DevExpress.DemoData.DataClasses;
+    using DemoDataClasses = DevExpress.DemoData.DataClasses;
     using Core.Serialization;
     using System.Reflection;
     using System.Windows.Resources;
@@ -18,7 +18,7 @@ namespace DevExpress.Xpf.DemoBase {
     /// Reads the product ID from the demo assembly. LoadCore then builds the catalogue for the
     /// current host. Groups holds the group order and Modules holds each group's modules.
     /// </summary>
-    public class DemoDataLoader {
+    public partial class DemoDataLoader {
         private DemoDataLoader(Assembly demoAssembly) {
             // Visibility and DemoAssembly must be set before ReadAttributes and any filtering run.
             // ReadAttributes needs the assembly, and filtering needs the host flag.
@@ -30,13 +30,13 @@ namespace DevExpress.Xpf.DemoBase {
         /// A single host flag. Module, link and badge flags are tested against it with bitwise AND,
         /// so a catalogue entry can target several hosts at once.
         /// </summary>
-        public DataClasses.XpfPlatformSupport Visibility { get; private set; }
+        public DemoDataClasses.XpfPlatformSupport Visibility { get; private set; }
         public Assembly DemoAssembly { get; private set; }
         public string ProductID { get; private set; }
-        public DataClasses.Product Product { get; private set; }
-        public DataClasses.Platform Platform { get; private set; }
-        public DataClasses.XpfDemo Demo { get; private set; }
-        public DataClasses.XpfDemoSpecialData DemoData { get; private set; }
+        public DemoDataClasses.Product Product { get; private set; }
+        public DemoDataClasses.Platform Platform { get; private set; }
+        public DemoDataClasses.XpfDemo Demo { get; private set; }
+        public DemoDataClasses.XpfDemoSpecialData DemoData { get; private set; }
         public GeneralizedUri ProductLogo { get; private set; }
         public string ProductVideoLink { get; private set; }
         public string ProductDocumentationLink { get; private set; }
@@ -57,14 +57,14 @@ namespace DevExpress.Xpf.DemoBase {
             this.Product = Linker.GetProduct(ProductID);
             this.Platform = Linker.GetPlatform(Product);
             // Only the product's first demo is used. An empty demo list throws here.
-            this.Demo = (DataClasses.XpfDemo)Linker.GetDemos(Product)[0];
-            this.DemoData = (DataClasses.XpfDemoSpecialData)Linker.GetSpecialData(Demo);
-            this.ProductLogo = Linker.GetProductImage(Product, DataClasses.DataNodeImageType.MainControl).PrepareToCreate<ImageSource>();
+            this.Demo = (DemoDataClasses.XpfDemo)Linker.GetDemos(Product)[0];
+            this.DemoData = (DemoDataClasses.XpfDemoSpecialData)Linker.GetSpecialData(Demo);
+            this.ProductLogo = Linker.GetProductImage(Product, DemoDataClasses.DataNodeImageType.MainControl).PrepareToCreate<ImageSource>();
             this.ProductVideoLink = Linker.GetProductVideoLink(Product);
             this.ProductDocumentationLink = Linker.GetProductDocumentationLink(Product);
             this.ProductTitle = Linker.GetProcessedString(Platform, Product.Title);
-            this.ProductSimpleLogo = Linker.GetProductImage(Product, DataClasses.DataNodeImageType.Logo).PrepareToCreate<ImageSource>();
-            this.PlatformLogo = Linker.GetPlatformImage(Platform, DataClasses.DataNodeImageType.Logo).PrepareToCreate<ImageSource>();
+            this.ProductSimpleLogo = Linker.GetProductImage(Product, DemoDataClasses.DataNodeImageType.Logo).PrepareToCreate<ImageSource>();
+            this.PlatformLogo = Linker.GetPlatformImage(Platform, DemoDataClasses.DataNodeImageType.Logo).PrepareToCreate<ImageSource>();
             this.WindowCaption = Linker.GetProcessedString(Product, Demo.WindowCaption);
 
             // Module types and group statics are resolved in both the demo assembly and this
@@ -81,21 +81,21 @@ namespace DevExpress.Xpf.DemoBase {
                 var description = Linker.GetProcessedString(Product, module.Description);
                 // Keeps only DemoModuleLink entries that are visible in this host and allowed by
                 // LinkHelper. Any other link object is dropped.
-                var links = module.Links.Filter<object>(linkObject => linkObject is DataClasses.DemoModuleLink && (((DataClasses.DemoModuleLink)linkObject).Visibility & Visibility) != 0 && LinkHelper.IsLinkAllowed(((DataClasses.DemoModuleLink)linkObject)));
-                var image = Linker.GetDemoSubnodeImage(Demo, module, DataClasses.DataNodeImageType.TransparentImage).PrepareToCreate<ImageSource>();
+                var links = module.Links.Filter<object>(linkObject => linkObject is DemoDataClasses.DemoModuleLink && (((DemoDataClasses.DemoModuleLink)linkObject).Visibility & Visibility) != 0 && LinkHelper.IsLinkAllowed(((DemoDataClasses.DemoModuleLink)linkObject)));
+                var image = Linker.GetDemoSubnodeImage(Demo, module, DemoDataClasses.DataNodeImageType.TransparentImage).PrepareToCreate<ImageSource>();
                 var moduleDescription = new DemoDescription() { Title = title, ShortDescription = shortDescription, Description = description, Links = links, Image = image };
                 // Badges are per host. A module marked new only for Browser shows IsNew false on
                 // the desktop.
                 moduleDescription.IsNew = (module.IsNew & Visibility) != 0;
                 moduleDescription.IsUpdated = (module.IsUpdated & Visibility) != 0;
                 moduleDescription.IsHighlighted = (module.IsHighlighted & Visibility) != 0;
-                Type type = DataClasses.Namespace.GetType(module.Type, DemoData.Namespaces, assemblies);
+                Type type = DemoDataClasses.Namespace.GetType(module.Type, DemoData.Namespaces, assemblies);
                 // An unresolved type or group aborts the whole load instead of skipping one
                 // module.
                 if (type == null) throw new Exception(string.Format("DemoModule *{0}* not found", module.Type));
                 moduleDescription.ModuleType = type;
                 moduleDescription.SupportsRightToLeft = (module.SupportsRightToLeft & Visibility) != 0;
-                var group = (GroupDescription)DataClasses.Namespace.GetStatic(module.Group, DemoData.Namespaces, assemblies);
+                var group = (GroupDescription)DemoDataClasses.Namespace.GetStatic(module.Group, DemoData.Namespaces, assemblies);
                 if (group == null)
                     throw new Exception(string.Format("GroupDescription *{0}* not found", module.Group));
                 moduleDescription.ModuleGroup = group;
@@ -120,7 +120,7 @@ namespace DevExpress.Xpf.DemoBase {
         void SetVisibility() {
             // Any host that is not a browser, including a plain WPF window, counts as desktop (the
             // Winforms flag).
-            Visibility = BrowserInteropHelper.IsBrowserHosted ? DataClasses.XpfPlatformSupport.Browser : DataClasses.XpfPlatformSupport.Winforms;
+            Visibility = BrowserInteropHelper.IsBrowserHosted ? DemoDataClasses.XpfPlatformSupport.Browser : DemoDataClasses.XpfPlatformSupport.Winforms;
         }
     }
     [AttributeUsage(AttributeTargets.Assembly)]

@@ -303,7 +303,7 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
 
         static void OnDemoModuleViewChanged(object sender, EventArgs e)
         {
-            if (Parts.DemoValuableInfo.DemoModuleView != DemoModuleView.View)
+            if (Parts.DemoValuableInfo.DemoModuleView != DemoModuleView.Demo)
                 Parts.DemoVisualInfo.IsThemeSelectorShown = false;
             UpdateDemoVisualInfoIsRTLSelectorVisible();
         }
@@ -408,7 +408,7 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
         /// </summary>
         static void UpdateDemoVisualInfoIsRTLSelectorVisible()
         {
-            Parts.DemoVisualInfo.IsRTLSelectorVisible = Parts.DemoValuableInfo.DemoModuleView == DemoModuleView.View && Parts.DemoValuableInfo.IsRTLSupported && !Parts.DemoValuableInfo.IsAboutShown;
+            Parts.DemoVisualInfo.IsRTLSelectorVisible = Parts.DemoValuableInfo.DemoModuleView == DemoModuleView.Demo && Parts.DemoValuableInfo.IsRTLSupported && !Parts.DemoValuableInfo.IsAboutShown;
         }
 
         /// <summary>

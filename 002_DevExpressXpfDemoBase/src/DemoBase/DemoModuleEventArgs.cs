@@ -9,6 +9,9 @@ namespace DevExpress.Xpf.DemoBase.DemoBase {
     public delegate void LoadEventHandler(object sender, LoadEventArgs e);
     public delegate void ThemeSelectedEventHandler(object sender, ThemeSelectedEventArgs e);
     public delegate void UnloadEventHandler(object sender, UnloadEventArgs e);
+    // The routed forms are unused by the callers, which take the EventArgs forms in DemoInterface.cs
+    // and DemoNavigatorControl.cs; they are kept apart in this nested namespace.
+    namespace Routed {
     /// <summary>
     /// These args derive from RoutedEventArgs so they can be raised as WPF routed events. Values
     /// are set once in the constructor.
@@ -33,5 +36,6 @@ namespace DevExpress.Xpf.DemoBase.DemoBase {
             UnloadedDemoModules = unloadedDemoModules;
         }
         public IList<DemoModuleBase> UnloadedDemoModules { get; private set; }
+    }
     }
 }

@@ -18,7 +18,7 @@ namespace DevExpress.Xpf.DemoBase.DemoInterface {
     /// Tracks the current demo module and forwards view, flow direction and popup state changes to
     /// it.
     /// </summary>
-    public class DemoValuableInfo : DemoValuableInfoBase {
+    public partial class DemoValuableInfo : DemoValuableInfoBase {
         private DemoDescription oldDemoDescription;
 
         public DemoValuableInfo() {

@@ -155,7 +155,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             DefaultStyleKey = typeof(ToolbarSimpleItem);
         }
         protected override void SetButtonStyle() {
-            Button.Style = ViewStyle == ToolbarItemViewStyle.Rectangular ? SimpleRadioItemSquareButtonStyle : SimpleRadioItemRoundButtonStyle;
+            Button.Style = ViewStyle == ToolbarItemViewStyle.Square ? SimpleRadioItemSquareButtonStyle : SimpleRadioItemRoundButtonStyle;
         }
         protected override void OnButtonClick(object sender, RoutedEventArgs e) {
             base.OnButtonClick(sender, e);
@@ -185,7 +185,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             DefaultStyleKey = typeof(ToolbarCheckItem);
         }
         protected override void SetButtonStyle() {
-            Button.Style = ViewStyle == ToolbarItemViewStyle.Rectangular ? CheckItemSquareButtonStyle : CheckItemRoundButtonStyle;
+            Button.Style = ViewStyle == ToolbarItemViewStyle.Square ? CheckItemSquareButtonStyle : CheckItemRoundButtonStyle;
         }
         protected override void OnButtonClick(object sender, RoutedEventArgs e) {
             base.OnButtonClick(sender, e);
@@ -199,7 +199,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             DefaultStyleKey = typeof(ToolbarRadioItem);
         }
         protected override void SetButtonStyle() {
-            Button.Style = ViewStyle == ToolbarItemViewStyle.Rectangular ? SimpleRadioItemSquareButtonStyle : SimpleRadioItemRoundButtonStyle;
+            Button.Style = ViewStyle == ToolbarItemViewStyle.Square ? SimpleRadioItemSquareButtonStyle : SimpleRadioItemRoundButtonStyle;
         }
         protected override void OnButtonClick(object sender, RoutedEventArgs e) {
             base.OnButtonClick(sender, e);
