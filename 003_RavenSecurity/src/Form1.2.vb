@@ -27,6 +27,7 @@ Partial Public Class Form1
                 Dim licx As New StreamReader(Application.StartupPath + "\License\licx.database.raven")
                 Dim content As String
                 content = licx.ReadToEnd
+                licx.Close()
                 'Load Tabs/Controls
                 'Free Edition
                 If content.Contains("Free Edition") Then

@@ -230,7 +230,7 @@ Partial Public Class Form1
                         Else
                             If AppVersion < onlineVersion Then
                                 MessageBox.Show("There is an update for Raven Security Database! Please close Raven Security.", "New Version!", MessageBoxButtons.OK, MessageBoxIcon.Information)
-                                Process.Start(Application.StartupPath & "\Database Downloader.exe")
+                                Process.Start(IO.Path.Combine(Application.StartupPath, "Database Downloader.exe"))
                             End If
 
                         End If
@@ -296,6 +296,7 @@ Partial Public Class Form1
                     Detect.ListBox1.Items.Add(ListBox1.SelectedItem)
                     Quarantine.ListBox2.Items.Add(ListBox1.SelectedItem)
                     Detect.Show()
+                    WriteToLog("Virus detected @ " & Now())
                     NotifyIcon1.BalloonTipIcon = ToolTipIcon.Warning
                     NotifyIcon1.Icon = My.Resources.bad
                     NotifyIcon1.BalloonTipTitle = "Raven Security Threat!"
@@ -318,6 +319,8 @@ Partial Public Class Form1
             files.Text = ""
             FlatTextBox1.ResetText()
             ProgressBar1.Value = 0
+            'No threat state only when nothing was detected; a scan that found something keeps its warning
+            If Quarantine.ListBox2.Items.Count = 0 Then
             notifyscan.NotificationType = NotificationBox.Type.Success
             notifyscan.Text = "Raven Security did not find any potentially unwanted folders, files, objects, or material on your computer! Congragulations you are free of any virus's known in our database!"
             bad.Visible = False
@@ -325,7 +328,6 @@ Partial Public Class Form1
             scan.Visible = False
             caution.Visible = False
             notifyscan.Visible = True
-            If ListBox1.Items.Count = 0 Then
                 settingsanimate.Visible = False
                 MsgBox("No Threats were detected", MsgBoxStyle.Information)
                 WriteToLog("No Threats were detected @ " & Now())
@@ -345,6 +347,8 @@ Partial Public Class Form1
                 NotifyIcon1.Visible = True
                 NotifyIcon1.ShowBalloonTip(10000)
             End If
+            'The next scan lists and checks its own files
+            ListBox1.Items.Clear()
         End If
     End Sub
 

@@ -364,7 +364,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub FlatButton10_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub FlatButton10_Click(sender As System.Object, e As System.EventArgs) Handles FlatButton10.Click
         Quarantine.Show()
     End Sub
 
@@ -439,6 +439,7 @@ Partial Public Class Form1
             NotifyIcon1.Visible = True
             NotifyIcon1.ShowBalloonTip(5000)
             animateform.Show()
+            animateform.Timer1.Start() 'its polling stopped at 100 at the end of the last refresh
         Else
             NotifyIcon1.BalloonTipIcon = ToolTipIcon.Error
             NotifyIcon1.BalloonTipTitle = "Raven Security"
@@ -566,7 +567,7 @@ Partial Public Class Form1
 
                             ' The downloader is started right after the user dismisses the message
                             ' box.
-                            Process.Start(Application.StartupPath + "\Database Downloader.exe")
+                            Process.Start(IO.Path.Combine(Application.StartupPath, "Database Downloader.exe"))
                         Else
                             MessageBox.Show("Raven Security database is up-to-date!" & vbNewLine & "Database", "No Updates!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If

@@ -306,6 +306,8 @@ Partial Public Class Form1
     End Sub
 #End Region
     Private Sub FlatToggle1_CheckedChanged(sender As Object) Handles FlatToggle1.CheckedChanged
+        FileSystemWatcher1.EnableRaisingEvents = FlatToggle1.Checked
+        My.Settings.userealtime = FlatToggle1.Checked.ToString.ToLower
         If FlatToggle1.Checked Then
             NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
             NotifyIcon1.BalloonTipTitle = "Raven Security Enabled"

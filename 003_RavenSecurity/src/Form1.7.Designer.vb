@@ -1155,15 +1155,15 @@ Partial Class Form1
         Me.GenesisHeader8.TabIndex = 1
         Me.GenesisHeader8.Text = "Other Products"
         '
-        'ListBox3
+        'ListBox3 (the real time detection list, under its toggle on the Welcome tab)
         '
+        Me.TabPage6.Controls.Add(Me.ListBox3)
         Me.ListBox3.FormattingEnabled = True
         Me.ListBox3.ItemHeight = 21
-        Me.ListBox3.Location = New System.Drawing.Point(760, 0)
+        Me.ListBox3.Location = New System.Drawing.Point(6, 45)
         Me.ListBox3.Name = "ListBox3"
-        Me.ListBox3.Size = New System.Drawing.Size(120, 88)
+        Me.ListBox3.Size = New System.Drawing.Size(300, 340)
         Me.ListBox3.TabIndex = 10
-        Me.ListBox3.Visible = False
         '
         'FlatMini1
         '

@@ -11,13 +11,17 @@ Partial Public Class Form1
         AddHandler bw.DoWork, AddressOf bw_DoWork
         AddHandler bw.ProgressChanged, AddressOf bw_ProgressChanged
         AddHandler bw.RunWorkerCompleted, AddressOf bw_RunWorkerCompleted
-        'Real time detection watches the temp folder, where downloaded and unpacked files land
+        'Real time detection: the folder of the settings (else the temp folder, where downloaded and unpacked files land), on or off as last set
         Try
-            FileSystemWatcher1.Path = My.Computer.FileSystem.SpecialDirectories.Temp
+            FileSystemWatcher1.Path = If(My.Settings.realtimepath = "", My.Computer.FileSystem.SpecialDirectories.Temp, My.Settings.realtimepath)
         Catch ex As Exception
         End Try
+        FlatToggle1.Checked = (My.Settings.userealtime = "true")
+        FileSystemWatcher1.EnableRaisingEvents = FlatToggle1.Checked
         'License
         licensecheck()
+        'Refresh Server Data, as its button does
+        FlatButton11_Click(FlatButton11, EventArgs.Empty)
     End Sub
 
     'Adds every file in the folder and in all of its subfolders to the list.
