@@ -115,7 +115,7 @@ Partial Public Class Form1
                             Case Is < InternetVirusDBVersions
                                 'Virus Database Downloader Call
                                 MessageBox.Show("There is an update for Raven Security Database! Please close Raven Security.", "New Version!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
-                                Process.Start(Application.StartupPath & "\Database Downloader.exe")
+                                Process.Start(IO.Path.Combine(Application.StartupPath, "Database Downloader.exe"))
                             Case Else
                                 MessageBox.Show("Raven Security database is up-to-date!" & ControlChars.NewLine & "Database", "No Updates!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
 

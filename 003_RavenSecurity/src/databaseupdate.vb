@@ -66,7 +66,7 @@ Public Class databaseupdate
         End If
         ' End stops the whole process right after starting the main program, whether or not the
         ' form was closed.
-        Process.Start(Application.StartupPath + "\Raven Security.exe")
+        Process.Start(IO.Path.Combine(Application.StartupPath, "Raven Security.exe"))
         End
     End Sub
 
