@@ -14,11 +14,27 @@ Public Module UI
         Dim licx = Path.Combine(Folder, "License", "licx.database.raven")
         Directory.CreateDirectory(Path.GetDirectoryName(licx))
         If licence Is Nothing Then File.Delete(licx) Else File.WriteAllText(licx, licence)
+        ' The start's server refresh asks the stand-in: the same database version there needs no answer.
+        File.Copy(Path.Combine(Folder, "Store", "Database Version.txt"), Path.Combine(ServerData(), "Server_Data", "Raven", "Database_Version.txt"), True)
+        If Raven_Security.My.MyProject.Forms.m_Form1 IsNot Nothing Then StopRefresh(Raven_Security.My.MyProject.Forms.m_Form1)
         Raven_Security.My.MyProject.Forms.Form1 = Nothing
         Dim form = Raven_Security.My.MyProject.Forms.Form1
+        If last Is Nothing Then AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() last.NotifyIcon1.Dispose()
+        last = form
         Shown = Boxes(Sub() form.Show(), answer)
         Return form
     End Function
+
+    ' Ends the server refresh that the form's start began, and takes its tray icon away.
+    Public Sub StopRefresh(form As Raven_Security.Form1)
+        Dim bw = CType(GetType(Raven_Security.Form1).GetField("bw", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), ComponentModel.BackgroundWorker)
+        bw?.CancelAsync()
+        WaitFor(Function() bw Is Nothing OrElse Not bw.IsBusy)
+        form.NotifyIcon1.Dispose()
+    End Sub
+
+    ' The last form started: its tray icon goes with the tests, before Mono finalizes it without a display.
+    Private last As Raven_Security.Form1
 
     ' The message boxes that the last StartForm1 showed.
     Public Shown As List(Of String)

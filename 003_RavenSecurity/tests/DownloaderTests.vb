@@ -1,0 +1,48 @@
+' Database Downloader, run as Raven runs it: the program from a copy of the output folder, with the
+' update server stand-in reached through the http_proxy setting that it inherits from the tests.
+Public Class DownloaderTests
+    ' The process whose command line runs "Raven Security.exe" from the folder, if any.
+    Private Shared Function RavenIn(dir As String) As Process
+        For Each p In Process.GetProcesses()
+            Dim line = ""
+            Try
+                line = File.ReadAllText($"/proc/{p.Id}/cmdline").Replace(ChrW(0), " ").Replace("\", "/")
+            Catch ex As IOException
+            End Try
+            If line.Contains(dir & "/Raven Security.exe") Then Return p
+        Next
+        Return Nothing
+    End Function
+
+    <Fact>
+    Public Sub DownloaderReplacesTheVirusListAndStoreDataThenStartsRavenAgain()
+        Dim data = ServerData()
+        File.WriteAllText(Path.Combine(data, "viruslist.dat"), "44D88612FEA8A8F36DE82E1278ABB02F" & vbLf)
+        File.WriteAllText(Path.Combine(data, "Data.raven"), "served store data")
+        Dim out = Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "..", "..", "out"))
+        Dim dir = Path.Combine(Path.GetTempPath(), "raven-downloader-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Path.Combine(dir, "Store"))
+        Dim raven As Process = Nothing
+        Try
+            For Each f In Directory.GetFiles(out)
+                File.Copy(f, Path.Combine(dir, Path.GetFileName(f)))
+            Next
+            File.WriteAllText(Path.Combine(dir, "viruslist.dat"), "old list")
+            File.WriteAllText(Path.Combine(dir, "Store", "data.raven"), "old data")
+            Dim downloader = Process.Start(New ProcessStartInfo("mono", """Database Downloader.exe""") With {.WorkingDirectory = dir, .UseShellExecute = False})
+            Assert.True(downloader.WaitForExit(60000))
+            Assert.Equal("44D88612FEA8A8F36DE82E1278ABB02F" & vbLf, File.ReadAllText(Path.Combine(dir, "viruslist.dat")))
+            Assert.Equal("served store data", File.ReadAllText(Path.Combine(dir, "Store", "data.raven")))
+            Assert.True(WaitFor(Function()
+                                    raven = RavenIn(dir)
+                                    Return raven IsNot Nothing
+                                End Function, 5000))
+            ' Raven comes up from its own folder (it stops at once when it can't load its libraries).
+            Threading.Thread.Sleep(3000)
+            Assert.True(Directory.Exists($"/proc/{raven.Id}"))
+        Finally
+            If raven IsNot Nothing Then raven.Kill()
+            Directory.Delete(dir, True)
+        End Try
+    End Sub
+End Class
