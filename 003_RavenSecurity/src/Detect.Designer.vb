@@ -84,7 +84,7 @@ Partial Class Detect
         Me.FlatLabel1.Name = "FlatLabel1"
         Me.FlatLabel1.Size = New System.Drawing.Size(536, 44)
         Me.FlatLabel1.TabIndex = 0
-        Me.FlatLabel1.Text = "Raven Security found these files in its virus database. They were added to the Quarantine."
+        Me.FlatLabel1.Text = "Raven Security found these files in its virus database."
         '
         'Detect
         '

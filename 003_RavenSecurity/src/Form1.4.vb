@@ -467,7 +467,7 @@ Partial Public Class Form1
         If (TileItem3.Checked = True) Then
             ' The executable must sit in the application folder. If it is missing, Process.Start
             ' throws, and nothing here catches it.
-            Process.Start(Application.StartupPath + "\Secure USB.exe")
+            Process.Start(IO.Path.Combine(Application.StartupPath, "Secure USB.exe"))
         End If
 
         If (TileItem3.Checked = False) Then
