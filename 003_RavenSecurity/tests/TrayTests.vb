@@ -17,7 +17,8 @@ Public Class TrayTests
                        Return s
                    End Function
         Dim quick = scan(Sub() Tray(form, "Scan (Quick)"), DialogResult.OK)
-        Assert.Equal("Quick Scan|TabPage19|True||True,False|Quick Scan Started ", quick)
+        ' (Quick Scan lists the temp folder, where the tests' own folder may lie.)
+        Assert.Equal($"Quick Scan|TabPage19|True||True,{Folder.StartsWith(Path.GetTempPath())}|Quick Scan Started ", quick)
         Assert.Equal(scan(Sub() Click(form.FlatButton4), DialogResult.OK), quick)
         Dim rootkit = scan(Sub() Tray(form, "Scan (Rootkit)"), DialogResult.OK)
         Assert.Equal("Rootkit Scan|TabPage19|True||False,True|Rootkit Scan Started ", rootkit)

@@ -16,6 +16,9 @@ Public Module UI
         If licence Is Nothing Then File.Delete(licx) Else File.WriteAllText(licx, licence)
         ' The start's server refresh asks the stand-in: the same database version there needs no answer.
         File.Copy(Path.Combine(Folder, "Store", "Database Version.txt"), Path.Combine(ServerData(), "Server_Data", "Raven", "Database_Version.txt"), True)
+        ' Real time detection watches a folder of the tests' own, not the temp folder that scans list.
+        Dim settings = Raven_Security.My.MySettings.Default
+        If settings.realtimepath = "" Then settings.realtimepath = Directory.CreateDirectory(Path.Combine(Folder, "RealTime")).FullName
         If Raven_Security.My.MyProject.Forms.m_Form1 IsNot Nothing Then StopRefresh(Raven_Security.My.MyProject.Forms.m_Form1)
         Raven_Security.My.MyProject.Forms.Form1 = Nothing
         Dim form = Raven_Security.My.MyProject.Forms.Form1
