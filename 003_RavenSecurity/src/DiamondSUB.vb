@@ -1,6 +1,11 @@
+' The subscription window of BronzeSUB, with the Diamond tier's title and what it unlocks.
 Public Class DiamondSUB
+    Inherits BronzeSUB
 
-    Private Sub FlatButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton1.Click
-        Me.Close()
+    Public Sub New()
+        Name = "DiamondSUB"
+        Text = "Diamond Subscription"
+        FormSkin1.Text = Text
+        FlatLabel1.Text = "Thank you! Raven Security is now registered with a Diamond Subscription." & vbCrLf & vbCrLf & "Restart Raven Security to unlock: Secure USB, Secure Recycle, Rocket Scan, Library Scan, Speed Scan, .NET Scan and Layer Scan."
     End Sub
 End Class

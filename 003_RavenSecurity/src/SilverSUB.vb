@@ -1,6 +1,11 @@
+' The subscription window of BronzeSUB, with the Silver tier's title and what it unlocks.
 Public Class SilverSUB
+    Inherits BronzeSUB
 
-    Private Sub FlatButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton1.Click
-        Me.Close()
+    Public Sub New()
+        Name = "SilverSUB"
+        Text = "Silver Subscription"
+        FormSkin1.Text = Text
+        FlatLabel1.Text = "Thank you! Raven Security is now registered with a Silver Subscription." & vbCrLf & vbCrLf & "Restart Raven Security to unlock: Secure USB, Secure Recycle, Rocket Scan, Library Scan and Speed Scan."
     End Sub
 End Class
