@@ -181,9 +181,13 @@ Partial Public Class Form1
             'add the .exe to the name you provide, i.e: NOTEPAD,
             'not NOTEPAD.EXE or false is always returned, even if
             'notepad is running.
-            If clsProcess.ProcessName.StartsWith(name) Then
-                Return True
-            End If
+            'A process that has ended since the list was taken has no name to read: it is passed over.
+            Try
+                If clsProcess.ProcessName.StartsWith(name) Then
+                    Return True
+                End If
+            Catch ex As InvalidOperationException
+            End Try
         Next
         Return False
     End Function

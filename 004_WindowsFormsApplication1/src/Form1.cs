@@ -120,6 +120,11 @@ namespace WindowsFormsApplication1
 
             foreach (Process process in Process.GetProcesses())
             {
+                // The name is read once and kept; a process that has ended since the list was
+                // taken has no name to read and is passed over.
+                try { _ = process.ProcessName; }
+                catch (InvalidOperationException) { continue; }
+
                 if (process.ProcessName.ToLower() == "wscript")
                     wsRunning = true;
 
