@@ -79,6 +79,9 @@ Public Module UI
 
     Private server As Process
 
+    ' The stand-in's log: a line for each request, with its address and the answer's code.
+    Public ReadOnly Requests As New Concurrent.ConcurrentQueue(Of String)
+
     ' The data folder of the update server stand-in (stubs/servers), started once on the port that
     ' the http_proxy setting names; tests write the files that it serves.
     Public Function ServerData() As String
@@ -87,7 +90,9 @@ Public Module UI
             Directory.CreateDirectory(Path.Combine(data, "Server_Data", "Raven"))
             Dim port = New Uri(Environment.GetEnvironmentVariable("http_proxy")).Port
             Dim script = Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "..", "..", "stubs", "servers", "standin.py"))
-            server = Process.Start(New ProcessStartInfo("python3", $"""{script}"" --port {port} --data ""{data}""") With {.UseShellExecute = False})
+            server = Process.Start(New ProcessStartInfo("python3", $"""{script}"" --port {port} --data ""{data}""") With {.UseShellExecute = False, .RedirectStandardError = True})
+            AddHandler server.ErrorDataReceived, Sub(sender, e) Requests.Enqueue(e.Data)
+            server.BeginErrorReadLine()
             AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() server.Kill()
             Threading.Thread.Sleep(1000)
         End If

@@ -2,7 +2,7 @@
 # Stand-in for Raven Security's servers (run on this machine, reached as an HTTP proxy):
 # the update server updates.example (serves the files of a data folder, http and https)
 # and the licence servers northwindlabs.example and fenterio.example (always refuse, 403).
-# Any other host is refused (502); nothing is ever connected outward.
+# Any other host is refused (502); nothing is ever connected outward. Each request is logged on stderr.
 # Usage: standin.py [--port 8631] [--data DIR] [--certs DIR]   (listens on 127.0.0.1)
 import argparse, os, ssl, urllib.parse
 from http.server import BaseHTTPRequestHandler, ThreadingHTTPServer
@@ -23,9 +23,6 @@ def kind(host):
 class Handler(BaseHTTPRequestHandler):
     protocol_version = "HTTP/1.1"
     tunnel_host = None
-
-    def log_message(self, *args):
-        pass
 
     def refuse(self, code):
         self.send_response(code)
