@@ -3,7 +3,6 @@ using System.Collections.Generic;
 using System.IO;
 using System.Windows;
 using System.Windows.Data;
-using System.Windows.Media.Animation;
 using DevExpress.Utils;
 using DevExpress.Xpf.DemoBase.DemoBase;
 using DevExpress.Xpf.DemoBase.Helpers;
@@ -14,20 +13,18 @@ namespace DevExpress.Xpf.DemoBase {
     /// and XAML viewers. ViewState says which pane is shown (also as the visual state of the same
     /// name); the module's source texts are read from the module assembly's embedded resources
     /// ("&lt;Type&gt;.xaml" and "&lt;Type&gt;.xaml.cs" or ".xaml.vb") the first time they are shown, and
-    /// LoadState is InProgress meanwhile. IsAboutMoving is true while the about storyboard runs.
+    /// LoadState is InProgress meanwhile. The about pane is shown and hidden without animation, so
+    /// IsAboutMoving stays false.
     /// </summary>
     public class DemoModuleControl : DemoBasePartUniversalControl {
         public static readonly DependencyProperty ContentProperty = DependencyProperty.Register("Content", typeof(FrameworkElement), typeof(DemoModuleControl), new PropertyMetadata(null));
         public static readonly DependencyProperty DescriptionProperty = DependencyProperty.Register("Description", typeof(string), typeof(DemoModuleControl), new PropertyMetadata(null));
         public static readonly DependencyProperty LinksProperty = DependencyProperty.Register("Links", typeof(List<object>), typeof(DemoModuleControl), new PropertyMetadata(null));
         public static readonly DependencyProperty OptionsTopTextProperty = DependencyProperty.Register("OptionsTopText", typeof(string), typeof(DemoModuleControl), new PropertyMetadata(string.Empty));
-        public static readonly DependencyProperty IsAboutShownProperty = DependencyProperty.Register("IsAboutShown", typeof(bool), typeof(DemoModuleControl),
-            new FrameworkPropertyMetadata(false, FrameworkPropertyMetadataOptions.BindsTwoWayByDefault, (d, e) => ((DemoModuleControl)d).RaiseIsAboutShownChanged(e)));
+        public static readonly DependencyProperty IsAboutShownProperty = DependencyProperty.Register("IsAboutShown", typeof(bool), typeof(DemoModuleControl), new PropertyMetadata(false));
         public static readonly DependencyProperty ViewStateProperty = DependencyProperty.Register("ViewState", typeof(DemoModuleView), typeof(DemoModuleControl),
             new PropertyMetadata(DemoModuleView.Demo, (d, e) => ((DemoModuleControl)d).GoToState(true)));
         public static readonly DependencyProperty LoadStateProperty = DependencyProperty.Register("LoadState", typeof(DemoModuleControlLoadState), typeof(DemoModuleControl), new PropertyMetadata(DemoModuleControlLoadState.Complete));
-        public static readonly DependencyProperty ShowAboutStoryboardProperty = StoryboardProperty.Register("ShowAboutStoryboard", typeof(DemoModuleControl), null, (d, e) => ((DemoModuleControl)d).RaiseAboutStoryboardChanged(e));
-        public static readonly DependencyProperty HideAboutStoryboardProperty = StoryboardProperty.Register("HideAboutStoryboard", typeof(DemoModuleControl), null, (d, e) => ((DemoModuleControl)d).RaiseAboutStoryboardChanged(e));
         string codeText;
         string xamlText;
 
@@ -62,17 +59,9 @@ namespace DevExpress.Xpf.DemoBase {
             get { return (DemoModuleControlLoadState)GetValue(LoadStateProperty); }
             private set { SetValue(LoadStateProperty, value); }
         }
-        public Storyboard ShowAboutStoryboard {
-            get { return (Storyboard)GetValue(ShowAboutStoryboardProperty); }
-            set { SetValue(ShowAboutStoryboardProperty, value); }
-        }
-        public Storyboard HideAboutStoryboard {
-            get { return (Storyboard)GetValue(HideAboutStoryboardProperty); }
-            set { SetValue(HideAboutStoryboardProperty, value); }
-        }
         /// <summary>The type of the module framed here; its assembly holds the source texts.</summary>
         public Type ModuleType { get; set; }
-        public bool IsAboutMoving { get; private set; }
+        public bool IsAboutMoving { get { return false; } }
         public CodeViewControl CodeTextViewer { get; private set; }
         public CodeViewControl XamlTextViewer { get; private set; }
         public FrameworkElement DescriptionPresenter { get; private set; }
@@ -125,25 +114,6 @@ namespace DevExpress.Xpf.DemoBase {
                 XamlTextViewer.CodeLanguage = CodeLanguage.XAML;
                 XamlTextViewer.CodeText = xamlText ?? string.Empty;
             }
-        }
-        void RaiseIsAboutShownChanged(DependencyPropertyChangedEventArgs e) {
-            if(ShowAboutStoryboard != null) ShowAboutStoryboard.Stop();
-            if(HideAboutStoryboard != null) HideAboutStoryboard.Stop();
-            Storyboard storyboard = (bool)e.NewValue ? ShowAboutStoryboard : HideAboutStoryboard;
-            if(storyboard == null) {
-                IsAboutMoving = false;
-                return;
-            }
-            IsAboutMoving = true;
-            Storyboard.SetTarget(storyboard, this);
-            storyboard.Begin();
-        }
-        void RaiseAboutStoryboardChanged(DependencyPropertyChangedEventArgs e) {
-            if(e.OldValue != null) ((Storyboard)e.OldValue).Completed -= OnAboutStoryboardCompleted;
-            if(e.NewValue != null) ((Storyboard)e.NewValue).Completed += OnAboutStoryboardCompleted;
-        }
-        void OnAboutStoryboardCompleted(object sender, EventArgs e) {
-            IsAboutMoving = false;
         }
         protected override void GoToStateCore(bool useTransitions) {
             base.GoToStateCore(useTransitions);
