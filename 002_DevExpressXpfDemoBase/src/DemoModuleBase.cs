@@ -6,7 +6,8 @@ namespace DevExpress.Xpf.DemoBase {
     /// <summary>
     /// Base of every demo module (a UserControl written by the demo). The shell drives its life:
     /// RaiseModuleAppear once it is on screen, RaiseBeforeModuleDisappear before it is taken away,
-    /// Clear, then RaiseAfterModuleDisappear. ActualLoaded is raised the first time it is loaded.
+    /// Clear, then RaiseAfterModuleDisappear; a module overrides these to act at those points.
+    /// ActualLoaded is raised the first time it is loaded.
     /// </summary>
     public abstract class DemoModuleBase : UserControl {
         public static readonly DependencyProperty IsPopupContentInvisibleProperty = DependencyProperty.Register("IsPopupContentInvisible", typeof(bool), typeof(DemoModuleBase), new PropertyMetadata(false));
@@ -27,23 +28,14 @@ namespace DevExpress.Xpf.DemoBase {
             set { SetValue(AllowSwitchingThemeProperty, value); }
         }
         public event EventHandler ActualLoaded;
-        public event EventHandler ModuleAppear;
-        public event EventHandler BeforeModuleDisappear;
-        public event EventHandler AfterModuleDisappear;
 
         /// <summary>A module that must not be left yet (for example with unsaved input) overrides this.</summary>
         public virtual bool CanLeave() {
             return true;
         }
-        public virtual void RaiseModuleAppear() {
-            if(ModuleAppear != null) ModuleAppear(this, EventArgs.Empty);
-        }
-        public virtual void RaiseBeforeModuleDisappear() {
-            if(BeforeModuleDisappear != null) BeforeModuleDisappear(this, EventArgs.Empty);
-        }
-        public virtual void RaiseAfterModuleDisappear() {
-            if(AfterModuleDisappear != null) AfterModuleDisappear(this, EventArgs.Empty);
-        }
+        public virtual void RaiseModuleAppear() { }
+        public virtual void RaiseBeforeModuleDisappear() { }
+        public virtual void RaiseAfterModuleDisappear() { }
         /// <summary>Drops the module's data context and content, so nothing it showed is kept alive by it.</summary>
         public virtual void Clear() {
             DataContext = null;
