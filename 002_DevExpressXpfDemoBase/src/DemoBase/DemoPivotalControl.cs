@@ -5,14 +5,13 @@ using DevExpress.Xpf.Core;
 
 namespace DevExpress.Xpf.DemoBase.DemoBase {
     /// <summary>
-    /// The theme selector part: lists the themes (the shell's own demo theme left out), keeps the
-    /// selected one and raises ThemeSelected when a theme is chosen. Initialize is raised once the
-    /// template is applied, which is when the list can be filled.
+    /// The theme selector part: lists the themes (the shell's own demo theme left out) and raises
+    /// ThemeSelected when a theme is chosen. Initialize is raised once the template is applied,
+    /// which is when the list can be filled.
     /// </summary>
     public class DemoPivotalControl : DemoBasePartUniversalControl {
         public static readonly DependencyProperty IsThemeSelectorShownProperty = DependencyProperty.Register("IsThemeSelectorShown", typeof(bool), typeof(DemoPivotalControl), new PropertyMetadata(false));
         public static readonly DependencyProperty ThemesProperty = DependencyProperty.Register("Themes", typeof(IList<Theme>), typeof(DemoPivotalControl), new PropertyMetadata(null));
-        public static readonly DependencyProperty SelectedThemeProperty = DependencyProperty.Register("SelectedTheme", typeof(Theme), typeof(DemoPivotalControl), new PropertyMetadata(null));
 
         public DemoPivotalControl() {
             DefaultStyleKey = typeof(DemoPivotalControl);
@@ -24,10 +23,6 @@ namespace DevExpress.Xpf.DemoBase.DemoBase {
         public IList<Theme> Themes {
             get { return (IList<Theme>)GetValue(ThemesProperty); }
             private set { SetValue(ThemesProperty, value); }
-        }
-        public Theme SelectedTheme {
-            get { return (Theme)GetValue(SelectedThemeProperty); }
-            private set { SetValue(SelectedThemeProperty, value); }
         }
         public event ThemeSelectedEventHandler ThemeSelected;
         public event EventHandler Initialize;
@@ -47,7 +42,6 @@ namespace DevExpress.Xpf.DemoBase.DemoBase {
         /// <summary>Null (for example a button without a theme) is ignored.</summary>
         public void SelectTheme(Theme theme) {
             if(theme == null) return;
-            SelectedTheme = theme;
             if(ThemeSelected != null)
                 ThemeSelected(this, new ThemeSelectedEventArgs(theme));
         }

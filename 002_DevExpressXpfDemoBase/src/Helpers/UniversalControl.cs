@@ -18,7 +18,6 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             Loaded += OnLoaded;
         }
         public event EventHandler ActualLoaded;
-        public bool IsActualLoaded { get { return actualLoadedRaised; } }
         /// <summary>True while the control is part of a displayed visual tree.</summary>
         public bool IsInVisualTree() {
             return DevExpress.Xpf.Core.FrameworkElementExtensions.IsInVisualTree(this);
