@@ -12,10 +12,6 @@ namespace DevExpress.Xpf.Core {
     public class Theme {
         static readonly List<Theme> themes = new List<Theme>();
         public static readonly Theme Office2007Silver = RegisterStandard("Office2007Silver");
-        public static readonly Theme Office2007Blue = RegisterStandard("Office2007Blue");
-        public static readonly Theme Office2007Black = RegisterStandard("Office2007Black");
-        public static readonly Theme DeepBlue = RegisterStandard("DeepBlue");
-        public static readonly Theme LightGray = RegisterStandard("LightGray");
         /// <summary>The theme of controls that have no theme name set.</summary>
         public static readonly Theme Default = Office2007Silver;
 
@@ -49,7 +45,6 @@ namespace DevExpress.Xpf.Core {
     public static class ThemeManager {
         public static readonly DependencyProperty ThemeNameProperty = DependencyProperty.RegisterAttached("ThemeName", typeof(string), typeof(ThemeManager),
             new FrameworkPropertyMetadata(null, FrameworkPropertyMetadataOptions.Inherits));
-        public static string GetThemeName(DependencyObject d) { return (string)d.GetValue(ThemeNameProperty); }
         public static void SetThemeName(DependencyObject d, string value) { d.SetValue(ThemeNameProperty, value); }
     }
     public class DXWindow : Window {

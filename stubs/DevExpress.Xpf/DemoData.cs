@@ -1,6 +1,7 @@
 // Stand-in for DevExpress.DemoData (the DevExpress demo catalogue library: products, platforms,
 // demos and their modules, plus image/link helpers), not served by any registry. Only the members
-// that DevExpress.Xpf.DemoBase (002) calls; the catalogue starts empty and is filled by the host.
+// that DevExpress.Xpf.DemoBase (002) calls; the catalogue starts empty and is filled by the host,
+// and its nodes carry no images.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -15,15 +16,9 @@ namespace DevExpress.DemoData.DataClasses {
     [Flags]
     public enum XpfPlatformSupport { None = 0, Winforms = 1, Browser = 2, All = Winforms | Browser }
     public enum DataNodeImageType { Logo, MainControl, TransparentImage }
-    /// <summary>A catalogue node: a title and its images by kind.</summary>
+    /// <summary>A catalogue node: a title. The nodes of this stand-in carry no images.</summary>
     public abstract class DataNode {
-        readonly Dictionary<DataNodeImageType, Uri> images = new Dictionary<DataNodeImageType, Uri>();
         public string Title { get; set; }
-        public IDictionary<DataNodeImageType, Uri> Images { get { return images; } }
-        internal Uri GetImage(DataNodeImageType type) {
-            Uri uri;
-            return images.TryGetValue(type, out uri) ? uri : null;
-        }
     }
     public class Platform : DataNode {
         public Platform() { Products = new List<Product>(); }
@@ -124,9 +119,10 @@ namespace DevExpress.DemoData {
         public static Platform GetPlatform(Product product) { return product.Platform; }
         public static IList GetDemos(Product product) { return product.Demos; }
         public static object GetSpecialData(XpfDemo demo) { return demo.SpecialData; }
-        public static Uri GetProductImage(Product product, DataNodeImageType type) { return product.GetImage(type); }
-        public static Uri GetPlatformImage(Platform platform, DataNodeImageType type) { return platform.GetImage(type); }
-        public static Uri GetDemoSubnodeImage(XpfDemo demo, XpfDemoModule module, DataNodeImageType type) { return module.GetImage(type); }
+        /// <summary>No image: the catalogue nodes carry none.</summary>
+        public static Uri GetProductImage(Product product, DataNodeImageType type) { return null; }
+        public static Uri GetPlatformImage(Platform platform, DataNodeImageType type) { return null; }
+        public static Uri GetDemoSubnodeImage(XpfDemo demo, XpfDemoModule module, DataNodeImageType type) { return null; }
         public static string GetProductVideoLink(Product product) { return product.VideoLink; }
         public static string GetProductDocumentationLink(Product product) { return product.DocumentationLink; }
         /// <summary>
