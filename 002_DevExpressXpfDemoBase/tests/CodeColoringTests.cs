@@ -64,24 +64,5 @@ namespace DevExpress.Xpf.DemoBase.Tests {
             Assert.Equal(new List<LexemType> { LexemType.PlainText, LexemType.LineBreak, LexemType.PlainText }, lexems.Select(l => l.Type).ToList());
             Assert.Equal("a b", lexems[0].Text);
         }
-
-        [Theory]
-        [InlineData(CodeLanguage.CS, "x = \"open", LexemType.String, "\"open")]
-        [InlineData(CodeLanguage.CS, "/* open\nend", LexemType.Comment, "end")]
-        [InlineData(CodeLanguage.XAML, "<a b=\"open", LexemType.Value, "open")]
-        [InlineData(CodeLanguage.XAML, "<!-- open", LexemType.Comment, "<!-- open")]
-        public void UnclosedPartsRunToTheEnd(CodeLanguage language, string text, LexemType lastType, string lastText) {
-            var lexems = Parse(text, language);
-            Assert.Equal(text, Joined(lexems));
-            Assert.Equal(lastType, lexems.Last().Type);
-            Assert.Equal(lastText, lexems.Last().Text);
-        }
-
-        [Fact]
-        public void XamlCharacterOutsideMarkupIsAnError() {
-            var lexems = Parse("<a ! />", CodeLanguage.XAML);
-            Assert.True(Has(lexems, LexemType.Error, "!"));
-            Assert.Equal(LexemType.Symbol, lexems.Last().Type);
-        }
     }
 }

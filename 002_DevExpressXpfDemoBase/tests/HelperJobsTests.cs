@@ -28,7 +28,10 @@ namespace DevExpress.Xpf.DemoBase.Tests {
             source.Raise();
             Assert.Equal(1, calls);
         }
+    }
 
+    // EventInstance keeps one wrapper per handler in a UniqueConverter, shared until the last release.
+    public class UniqueConverterTests {
         [Fact]
         public void ReleasingAnUnknownSourceThrows() {
             var converter = new UniqueConverter<string, object>(s => new object());
