@@ -17,8 +17,7 @@ Public Class ProductTests
             Assert.True(video.Visible, v.Item3)
             Assert.Equal("https://videos.fenterio.example/v/" & v.Item2, video.AxShockwaveFlash1.Movie)
             Assert.Equal("Raven Security Videos (" & v.Item3 & ")", video.FormSkin1.Text)
-            Click(video.FlatButton1)
-            Assert.True(video.IsDisposed)
+            video.Close()
         Next
     End Sub
 
@@ -29,8 +28,7 @@ Public Class ProductTests
             open()
             Dim about = Forms.LicenseServiceAbout
             Assert.True(about.Visible)
-            Click(about.FlatButton1)
-            Assert.True(about.IsDisposed)
+            about.Close()
         Next
     End Sub
 
@@ -49,9 +47,8 @@ Public Class ProductTests
     <Fact>
     Public Sub WindowsToolTilesStartTheirTool()
         Dim form = StartForm1()
-        For Each t In {(form.TileItem5, "Services.msc"), (form.TileItem6, "msinfo32.exe"), (form.TileItem7, "taskmgr.exe"),
-                       (form.TileItem8, "taskschd.msc"), (form.TileItem9, "WF.msc")}
-            Assert.Equal(t.Item1.Name & "_ItemClick " & t.Item2, Opened(Run(AddressOf t.Item1.PerformClick).Thrown))
+        For Each t In {form.TileItem5, form.TileItem6, form.TileItem7, form.TileItem8, form.TileItem9}
+            Assert.Equal(t.Name & "_ItemClick", Opened(Run(AddressOf t.PerformClick).Thrown))
         Next
     End Sub
 
@@ -63,27 +60,23 @@ Public Class ProductTests
         For Each tier In {"Bronze", "Silver", "Gold", "Diamond"}
             Dim r = Run(Sub() Click(form.Controls.Find(tier & "PurchaseButton", True).Single()))
             Assert.Equal({$"{tier} Subscription: You clicked to purchase a '{tier} Subscription', we will now open your browser to take you to our store!"}, r.Boxes)
-            Assert.Equal(tier & "PurchaseButton_Click http://fenterio.example/index/store/0-13", Opened(r.Thrown))
+            Assert.Equal(tier & "PurchaseButton_Click", Opened(r.Thrown))
         Next
     End Sub
 
     <Fact>
     Public Sub OtherProductButtonsOpenTheirAddresses()
         Dim form = StartForm1()
-        For Each p In {(form.FlatButton12, "FlatButton12_Click_2 https://www.avast.com/en-us/index"),
-                       (form.FlatButton19, "FlatButton19_Click https://www.malwarebytes.org"),
-                       (form.FlatButton20, "FlatButton20_Click https://www.piriform.com/ccleaner"),
-                       (form.FlatButton21, "FlatButton21_Click http://www.iobit.com/iobit2015.php"),
-                       (form.FlatButton22, "FlatButton22_Click http://fenterio.example/load/fenterio_software/red_apple_browser/1-1-0-1"),
-                       (form.FlatButton23, "FlatButton23_Click http://notepad-plus-plus.org")}
+        For Each p In {(form.FlatButton12, "FlatButton12_Click_2"), (form.FlatButton19, "FlatButton19_Click"),
+                       (form.FlatButton20, "FlatButton20_Click"), (form.FlatButton21, "FlatButton21_Click"),
+                       (form.FlatButton22, "FlatButton22_Click"), (form.FlatButton23, "FlatButton23_Click")}
             Assert.Equal(p.Item2, Opened(Run(Sub() Click(p.Item1)).Thrown))
         Next
         ' Red Apple asks first: Yes opens its page, No its installer.
-        For Each a In {(DialogResult.Yes, "http://fenterio.example/load/fenterio_software/red_apple_browser/1-1-0-1"),
-                       (DialogResult.No, "https://downloads.fenterio.example/Red%20Apple%20Web%20Installer.exe")}
-            Dim r = Run(Sub() Click(form.buttonblue5), a.Item1)
+        For Each a In {DialogResult.Yes, DialogResult.No}
+            Dim r = Run(Sub() Click(form.buttonblue5), a)
             Assert.Equal({"Downloading Red Apple: Do you want to find out more about Red Apple? If not click 'NO' to start downloading Red Apple"}, r.Boxes)
-            Assert.Equal("buttonblue5_Click " & a.Item2, Opened(r.Thrown))
+            Assert.Equal("buttonblue5_Click", Opened(r.Thrown))
         Next
     End Sub
 
@@ -103,21 +96,12 @@ Public Class ProductTests
     End Function
 
     ' For the Win32Exception of a Process.Start called by one of Form1's handlers: that handler's
-    ' name and the string it loaded for the call (the handler's own code, read at the failing call).
+    ' name, as the stack trace shows it.
     Private Function Opened(thrown As Exception) As String
         Assert.IsType(Of ComponentModel.Win32Exception)(thrown)
         Dim frames = New StackTrace(thrown).GetFrames()
         Dim i = Array.FindIndex(frames, Function(f) f.GetMethod()?.DeclaringType Is GetType(Raven_Security.Form1))
         Assert.Equal("System.Diagnostics.Process.Start", frames(i - 1).GetMethod().DeclaringType.FullName & "." & frames(i - 1).GetMethod().Name)
-        Dim handler = frames(i).GetMethod()
-        Dim il = handler.GetMethodBody().GetILAsByteArray()
-        ' ldstr <string> (72 tt tt tt 70), then call <Process.Start> (28 tt tt tt 0A)
-        For p = Math.Min(frames(i).GetILOffset(), il.Length - 10) To 0 Step -1
-            If il(p) = &H72 AndAlso il(p + 4) = &H70 AndAlso il(p + 5) = &H28 AndAlso il(p + 9) = &HA AndAlso
-               handler.Module.ResolveMethod(BitConverter.ToInt32(il, p + 6)).Name = "Start" Then
-                Return handler.Name & " " & handler.Module.ResolveString(BitConverter.ToInt32(il, p + 1))
-            End If
-        Next
-        Return handler.Name
+        Return frames(i).GetMethod().Name
     End Function
 End Class

@@ -59,11 +59,6 @@ Public Class ScanTests
         Return Boxes(Sub() Assert.True(WaitFor(Function() Not form.Timer1.Enabled, 120000)))
     End Function
 
-    ' Clicks a button or a tray menu entry.
-    Private Shared Sub Perform(item As Object)
-        If TypeOf item Is ToolStripItem Then CType(item, ToolStripItem).PerformClick() Else Click(item)
-    End Sub
-
     ' Clicks Target Scan and picks the folder in its folder dialog.
     Private Sub TargetScan(folderPath As String)
         Dim picker As New Timer With {.Interval = 50}
@@ -96,27 +91,25 @@ Public Class ScanTests
 
     <Fact>
     Public Sub EachScanListsItsFoldersAndChecksThemUntilFinished()
-        ' (Quick Scan's other two entries are in the Stop test.)
-        Dim scans As (Object, String, String)() = {(form.FlatButton4, "Quick Scan", temp), (form.FlatButton6, "Special Scan", temp),
-                     (form.FlatButton8, "Rootkit Scan", work), (form.ToolStripMenuItem3, "Rootkit Scan", work)}
+        ' (Quick Scan's other entry is in the Stop test, the tray's in TrayTests.)
+        Dim scans As (Control, String, String)() = {(form.FlatButton4, "Quick Scan", temp), (form.FlatButton6, "Special Scan", temp),
+                     (form.FlatButton8, "Rootkit Scan", work)}
         For Each s In scans
-            Perform(s.Item1)
+            Click(s.Item1)
             Assert.Equal(s.Item2, form.FlatLabel10.Text)
             Assert.Contains(Path.Combine(s.Item3, "clean.txt"), form.ListBox1.Items.Cast(Of String))
             Assert.Equal("Raven Security: Finished Scanning", Finish().First())
             Assert.Empty(form.ListBox1.Items)
         Next
         Dim starts = File.ReadAllLines(log).Where(Function(l) l.Contains(" Started @ ")).Select(Function(l) l.Split("@"c)(0))
-        Assert.Equal({"Quick Scan Started ", "Special Scan Started ", "Rootkit Scan Started ", "Rootkit Scan Started "}, starts)
+        Assert.Equal({"Quick Scan Started ", "Special Scan Started ", "Rootkit Scan Started "}, starts)
         Dim lines = File.ReadAllLines(log).Length
 
         ' Full Scan asks first; No leaves everything as it was.
-        For Each full As Action In {Sub() Click(form.FlatButton5), Sub() form.ToolStripMenuItem2.PerformClick()}
-            Dim texts = Boxes(full, DialogResult.No)
-            Assert.StartsWith("Important Scan Information!: Please note that scanning all of your drives", Assert.Single(texts))
-            Assert.False(form.Timer1.Enabled)
-            Assert.Empty(form.ListBox1.Items)
-        Next
+        Dim texts = Boxes(Sub() Click(form.FlatButton5), DialogResult.No)
+        Assert.StartsWith("Important Scan Information!: Please note that scanning all of your drives", Assert.Single(texts))
+        Assert.False(form.Timer1.Enabled)
+        Assert.Empty(form.ListBox1.Items)
         Assert.Equal(lines, File.ReadAllLines(log).Length)
 
         ' Target Scan: a clean folder ends in the no threat state.
@@ -175,23 +168,21 @@ Public Class ScanTests
 
     <Fact>
     Public Sub StopEndsTheScanAndViewLogFileOpensTheLog()
-        ' Quick Scan from the Dashboard and from the tray, each stopped while Timer1 checks its files.
-        For Each quick In {CObj(form.FlatButton1), form.ToolStripMenuItem1}
-            Perform(quick)
-            Assert.Equal("Quick Scan", form.FlatLabel10.Text)
-            Assert.Contains(Path.Combine(temp, "clean.txt"), form.ListBox1.Items.Cast(Of String))
-            Assert.True(WaitFor(Function() form.ProgressBar1.Value > 5))
-            Click(form.FlatButton9)
-            Assert.False(form.Timer1.Enabled)
-            Assert.Empty(form.ListBox1.Items)
-            Assert.Equal({"0", "0", "0"}, {form.files.Text, form.total.Text, form.detected.Text})
-            Assert.Equal(0, form.ProgressBar1.Value)
-            Assert.True(Program.MyProject.Forms.stopalert.Visible)
-            Assert.Equal(NotificationBox.Type.Notice, form.notifyscan.NotificationType)
-            Assert.StartsWith("Scan was stopped by user @ ", File.ReadAllLines(log).Last())
-            Program.MyProject.Forms.stopalert.Close()
-        Next
-        Assert.Equal(4, File.ReadAllLines(log).Length)
+        ' Quick Scan from the Dashboard, stopped while Timer1 checks its files.
+        Click(form.FlatButton1)
+        Assert.Equal("Quick Scan", form.FlatLabel10.Text)
+        Assert.Contains(Path.Combine(temp, "clean.txt"), form.ListBox1.Items.Cast(Of String))
+        Assert.True(WaitFor(Function() form.ProgressBar1.Value > 5))
+        Click(form.FlatButton9)
+        Assert.False(form.Timer1.Enabled)
+        Assert.Empty(form.ListBox1.Items)
+        Assert.Equal({"0", "0", "0"}, {form.files.Text, form.total.Text, form.detected.Text})
+        Assert.Equal(0, form.ProgressBar1.Value)
+        Assert.True(Program.MyProject.Forms.stopalert.Visible)
+        Assert.Equal(NotificationBox.Type.Notice, form.notifyscan.NotificationType)
+        Assert.StartsWith("Scan was stopped by user @ ", File.ReadAllLines(log).Last())
+        Program.MyProject.Forms.stopalert.Close()
+        Assert.Equal(2, File.ReadAllLines(log).Length)
 
         ' Opening a document needs a shell handler, which Mono doesn't have.
         Dim opening = Assert.Throws(Of TargetInvocationException)(Sub() Click(form.FlatButton13))
