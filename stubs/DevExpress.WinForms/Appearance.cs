@@ -1,5 +1,6 @@
 // Stand-in for DevExpress WinForms' appearance settings (DevExpress.Utils.AppearanceObject), written
-// from Raven Security's use of it: the back colour and font a stand-in control paints with.
+// from Raven Security's use of it: the back colour and font the designer sets (the stand-in
+// ProgressPanel paints with the fonts).
 using System.Drawing;
 
 namespace DevExpress.Utils

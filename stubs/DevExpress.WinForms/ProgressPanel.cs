@@ -25,16 +25,14 @@ namespace DevExpress.XtraWaitForm
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public AppearanceObject AppearanceCaption { get; } = new AppearanceObject();
         public AppearanceObject AppearanceDescription { get; } = new AppearanceObject();
-        public string Caption { get { return caption; } set { caption = value ?? ""; Invalidate(); } }
-        public string Description { get { return description; } set { description = value ?? ""; Invalidate(); } }
+        public string Caption { get { return caption; } set { caption = value; Invalidate(); } }
+        public string Description { get { return description; } set { description = value; Invalidate(); } }
 
         protected override void OnPaint(PaintEventArgs e)
         {
-            if (Appearance.Options.UseBackColor && Appearance.BackColor.A > 0)
-                using (var back = new SolidBrush(Appearance.BackColor)) e.Graphics.FillRectangle(back, ClientRectangle);
             base.OnPaint(e);
-            var captionFont = AppearanceCaption.Options.UseFont && AppearanceCaption.Font != null ? AppearanceCaption.Font : Font;
-            var descFont = AppearanceDescription.Options.UseFont && AppearanceDescription.Font != null ? AppearanceDescription.Font : Font;
+            var captionFont = AppearanceCaption.Font;
+            var descFont = AppearanceDescription.Font;
             int top = 4, ch = captionFont.Height, dh = descFont.Height;
             TextRenderer.DrawText(e.Graphics, caption, captionFont, new Point(8, top), ForeColor);
             TextRenderer.DrawText(e.Graphics, description, descFont, new Point(8, top + ch + 2), ForeColor);

@@ -1,15 +1,14 @@
 // Stand-in for DevExpress WinForms' skin switches (DevExpress.Skins.SkinManager,
 // DevExpress.LookAndFeel.UserLookAndFeel) and the ribbon gallery component
 // (DevExpress.XtraBars.Ribbon.Gallery.GalleryControlGallery), written from Raven Security's use of
-// them. Plain WinForms has no skins: the chosen skin is only recorded.
+// them. Plain WinForms has no skins: the skin calls do nothing.
 using System.ComponentModel;
 
 namespace DevExpress.Skins
 {
     public static class SkinManager
     {
-        public static bool FormSkinsEnabled { get; private set; }
-        public static void EnableFormSkins() { FormSkinsEnabled = true; }
+        public static void EnableFormSkins() { }
     }
 }
 
@@ -18,8 +17,7 @@ namespace DevExpress.LookAndFeel
     public class UserLookAndFeel
     {
         public static UserLookAndFeel Default { get; } = new UserLookAndFeel();
-        public string SkinName { get; private set; } = "DevExpress Style";
-        public void SetSkinStyle(string skinName) { SkinName = skinName; }
+        public void SetSkinStyle(string skinName) { }
     }
 }
 
