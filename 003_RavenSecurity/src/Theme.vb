@@ -30,17 +30,10 @@ Public MustInherit Class ThemeControl
         End Using
     End Sub
 
-    ' Fills the control (greyed when disabled), draws an optional image at the left or right and the text.
-    Protected Sub PaintButton(g As Graphics, back As Color, fore As Color, Optional img As Image = Nothing, Optional imageLeft As Boolean = True)
-        FillRect(g, If(Enabled, back, Color.FromArgb(110, 110, 110)), ClientRectangle)
-        Dim r As Rectangle = ClientRectangle
-        If img IsNot Nothing Then
-            Dim h As Integer = Math.Min(img.Height, Height - 8)
-            Dim x As Integer = If(imageLeft, 4, Width - h - 4)
-            g.DrawImage(img, x, (Height - h) \ 2, h, h)
-            r = New Rectangle(If(imageLeft, h + 8, 0), 0, Width - h - 8, Height)
-        End If
-        DrawText(g, Text, Font, If(Enabled, fore, Color.FromArgb(200, 200, 200)), r)
+    ' Fills the control and draws the text.
+    Protected Sub PaintButton(g As Graphics, back As Color, fore As Color)
+        FillRect(g, back, ClientRectangle)
+        DrawText(g, Text, Font, fore, ClientRectangle)
     End Sub
 End Class
 
@@ -66,8 +59,7 @@ Public MustInherit Class ThemeContainer
     End Sub
 End Class
 
-' Fills its form: a header with the title, a body, a border. Dragging the header moves the form;
-' double-clicking it maximises/restores the form when HeaderMaximize is on.
+' Fills its form: a header with the title, a body, a border. Dragging the header moves the form.
 Public Class FormSkin
     Inherits ThemeContainer
 
@@ -104,14 +96,6 @@ Public Class FormSkin
         Dim f As Form = FindForm()
         If _dragging AndAlso f IsNot Nothing AndAlso f.WindowState = FormWindowState.Normal Then
             f.Location = New Point(f.Left + e.X - _down.X, f.Top + e.Y - _down.Y)
-        End If
-    End Sub
-
-    Protected Overrides Sub OnMouseDoubleClick(e As MouseEventArgs)
-        MyBase.OnMouseDoubleClick(e)
-        Dim f As Form = FindForm()
-        If HeaderMaximize AndAlso f IsNot Nothing AndAlso e.Y < HeaderHeight Then
-            f.WindowState = If(f.WindowState = FormWindowState.Maximized, FormWindowState.Normal, FormWindowState.Maximized)
         End If
     End Sub
 
@@ -303,7 +287,6 @@ Public MustInherit Class ThemeTextBox
         End Get
         Set(value As Boolean)
             Box.Multiline = value
-            LayoutBox()
         End Set
     End Property
 
@@ -354,11 +337,7 @@ Public MustInherit Class ThemeTextBox
 
     Private Sub LayoutBox()
         If Box Is Nothing Then Return
-        If Box.Multiline Then
-            Box.SetBounds(6, 6, Width - 12, Height - 12)
-        Else
-            Box.SetBounds(6, (Height - Box.Height) \ 2, Width - 12, Box.Height)
-        End If
+        Box.SetBounds(6, (Height - Box.Height) \ 2, Width - 12, Box.Height)
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
@@ -507,12 +486,11 @@ Public Class FlatProgressBar
     End Sub
 End Class
 
-' Progress bar showing MainText (when Showtext is on).
+' Progress bar showing MainText.
 Public Class GenesisProgressBar
     Inherits FlatProgressBar
 
     Private _mainText As String = ""
-    Private _showText As Boolean = True
 
     Public Sub New()
         Size = New Size(300, 22)
@@ -529,18 +507,10 @@ Public Class GenesisProgressBar
     End Property
 
     Public Property Showtext As Boolean
-        Get
-            Return _showText
-        End Get
-        Set(value As Boolean)
-            _showText = value
-            Invalidate()
-        End Set
-    End Property
 
     Protected Overrides ReadOnly Property Caption As String
         Get
-            Return If(_showText, _mainText, "")
+            Return _mainText
         End Get
     End Property
 End Class
@@ -581,31 +551,16 @@ Public Class GenesisFlatLabel
     Inherits Label
 End Class
 
+' GenesisButton and ValleyButton: Form1's designer only creates them, never places them.
 Public Class GenesisButton
     Inherits ThemeControl
-
-    Public Sub New()
-        Size = New Size(100, 30)
-    End Sub
-
-    Protected Overrides Sub OnPaint(e As PaintEventArgs)
-        PaintButton(e.Graphics, Color.FromArgb(35, 168, 109), Color.White)
-    End Sub
 End Class
 
 Public Class ValleyButton
     Inherits ThemeControl
-
-    Public Sub New()
-        Size = New Size(100, 30)
-    End Sub
-
-    Protected Overrides Sub OnPaint(e As PaintEventArgs)
-        PaintButton(e.Graphics, Color.FromArgb(70, 70, 70), Color.White)
-    End Sub
 End Class
 
-' Blue button with an optional image at its left.
+' Blue button.
 Public Class ButtonBlue
     Inherits ThemeControl
 
@@ -617,17 +572,16 @@ Public Class ButtonBlue
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
-        PaintButton(e.Graphics, Color.FromArgb(52, 120, 200), Color.White, Image)
+        PaintButton(e.Graphics, Color.FromArgb(52, 120, 200), Color.White)
     End Sub
 End Class
 
-' Dark button with an optional image at its left or right.
+' Dark button.
 Public Class TheEmpireButton
     Inherits ThemeControl
 
     Public Enum ImageAlignments
         Left
-        Right
     End Enum
 
     Public Property Image As Image
@@ -638,66 +592,36 @@ Public Class TheEmpireButton
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
-        PaintButton(e.Graphics, Color.FromArgb(40, 40, 40), Color.White, Image, ImageAlignment = ImageAlignments.Left)
+        PaintButton(e.Graphics, Color.FromArgb(40, 40, 40), Color.White)
     End Sub
 End Class
 
-' Check box drawn as a slider at the left or right of its text; a click toggles Checked.
+' Check box drawn as a slider at the right of its text; the designers set every one checked and disabled.
 Public Class TheEmpireCheckbox
     Inherits ThemeControl
 
     Public Enum SliderLocations
-        Left
         Right
     End Enum
 
-    Private _checked As Boolean
-    Private _slider As SliderLocations
+    Public Property Checked As Boolean
+    Public Property SliderLocation As SliderLocations
 
     Public Sub New()
         Size = New Size(116, 21)
-        Cursor = Cursors.Hand
-    End Sub
-
-    Public Property Checked As Boolean
-        Get
-            Return _checked
-        End Get
-        Set(value As Boolean)
-            _checked = value
-            Invalidate()
-        End Set
-    End Property
-
-    Public Property SliderLocation As SliderLocations
-        Get
-            Return _slider
-        End Get
-        Set(value As SliderLocations)
-            _slider = value
-            Invalidate()
-        End Set
-    End Property
-
-    Protected Overrides Sub OnClick(e As EventArgs)
-        Checked = Not _checked
-        MyBase.OnClick(e)
     End Sub
 
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
         Dim g As Graphics = e.Graphics
         Dim sw As Integer = Math.Min(36, Width \ 2)
-        Dim atLeft As Boolean = _slider = SliderLocations.Left
-        Dim slider As New Rectangle(If(atLeft, 0, Width - sw), 2, sw, Height - 4)
+        Dim slider As New Rectangle(Width - sw, 2, sw, Height - 4)
         FillRect(g, Color.FromArgb(225, 225, 225), slider)
-        Dim knob As New Rectangle(If(_checked, slider.Right - sw \ 2, slider.Left), slider.Top, sw \ 2, slider.Height)
-        FillRect(g, If(_checked, Color.FromArgb(35, 168, 109), Color.FromArgb(130, 130, 130)), knob)
-        Dim r As New Rectangle(If(atLeft, sw + 4, 2), 0, Width - sw - 6, Height)
-        DrawText(g, Text, Font, If(Enabled, ForeColor, Color.Gray), r, StringAlignment.Near)
+        FillRect(g, Color.FromArgb(35, 168, 109), New Rectangle(slider.Right - sw \ 2, slider.Top, sw \ 2, slider.Height))
+        DrawText(g, Text, Font, Color.Gray, New Rectangle(2, 0, Width - sw - 6, Height), StringAlignment.Near)
     End Sub
 End Class
 
-' Message box of a type (notice, success, warning, help) with an optional close sign that hides it.
+' Message box of a type (notice, success, warning, help).
 Public Class NotificationBox
     Inherits ThemeControl
 
@@ -709,10 +633,10 @@ Public Class NotificationBox
     End Enum
 
     Private _type As Type
-    Private _showBox As Boolean = True
-    Private _showClose As Boolean = True
 
     Public Property RoundedCorners As Boolean
+    Public Property ShowCloseButton As Boolean
+    Public Property ShowNotificationBox As Boolean
 
     Public Sub New()
         Size = New Size(300, 38)
@@ -729,33 +653,7 @@ Public Class NotificationBox
         End Set
     End Property
 
-    Public Property ShowCloseButton As Boolean
-        Get
-            Return _showClose
-        End Get
-        Set(value As Boolean)
-            _showClose = value
-            Invalidate()
-        End Set
-    End Property
-
-    Public Property ShowNotificationBox As Boolean
-        Get
-            Return _showBox
-        End Get
-        Set(value As Boolean)
-            _showBox = value
-            Invalidate()
-        End Set
-    End Property
-
-    Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
-        MyBase.OnMouseClick(e)
-        If _showClose AndAlso e.X > Width - 20 AndAlso e.Y < 20 Then Visible = False
-    End Sub
-
     Protected Overrides Sub OnPaint(e As PaintEventArgs)
-        If Not _showBox Then Return
         Dim g As Graphics = e.Graphics
         Dim mark As Color
         Select Case _type
@@ -767,10 +665,9 @@ Public Class NotificationBox
         FillRect(g, BackColor, ClientRectangle)
         FillRect(g, mark, New Rectangle(0, 0, 5, Height))
         Using bold As New Font(Font, FontStyle.Bold)
-            DrawText(g, _type.ToString(), bold, ForeColor, New Rectangle(12, 2, Width - 34, bold.Height), StringAlignment.Near)
-            DrawText(g, Text, Font, ForeColor, New Rectangle(12, bold.Height + 2, Width - 34, Height - bold.Height - 4), StringAlignment.Near)
+            DrawText(g, _type.ToString(), bold, ForeColor, New Rectangle(12, 2, Width - 14, bold.Height), StringAlignment.Near)
+            DrawText(g, Text, Font, ForeColor, New Rectangle(12, bold.Height + 2, Width - 14, Height - bold.Height - 4), StringAlignment.Near)
         End Using
-        If _showClose Then DrawText(g, "X", Font, ForeColor, New Rectangle(Width - 20, 0, 20, 20))
     End Sub
 End Class
 
@@ -806,7 +703,7 @@ Public Class GroupDropBox
             If _checked AndAlso Not value Then _openSize = Size
             _checked = value
             If value Then
-                If Not _openSize.IsEmpty Then Size = _openSize
+                Size = _openSize
             Else
                 Height = HeaderHeight
             End If
