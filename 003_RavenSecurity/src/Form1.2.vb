@@ -398,9 +398,9 @@ Partial Public Class Form1
                 bw.ReportProgress(i * 10)
             End If
         Next
-        offersrefresh()
-        newsrefresh()
         Try
+            offersrefresh()
+            newsrefresh()
         Catch ex As Exception
             MessageBox.Show("Sorry but something went wrong! Try to refresh server data." & "Original Error: " & ex.Message, "Error", MessageBoxButtons.OK)
         End Try
@@ -444,7 +444,8 @@ Partial Public Class Form1
         animateform.Hide()
         If e.Cancelled = True Then
         ElseIf e.Error IsNot Nothing Then
-
+            MessageBox.Show("Sorry but something went wrong! Try to refresh server data." & "Original Error: " & e.Error.Message, "Error", MessageBoxButtons.OK)
+            Return
         Else
             GenesisProgressBar1.MainText = "Done! Please Wait..."
             If GenesisProgressBar1.Value = 100 Then

@@ -21,6 +21,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             TextBox1.Text = onlineVersion.ToString
@@ -35,6 +36,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             FlatButton2.Text = onlineVersion.ToString
@@ -49,6 +51,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             AxShockwaveFlash1.Movie = onlineVersion.ToString
@@ -64,6 +67,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             TextBox2.Text = onlineVersion.ToString
@@ -78,6 +82,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             FlatButton3.Text = onlineVersion.ToString
@@ -92,6 +97,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             AxShockwaveFlash2.Movie = onlineVersion.ToString
@@ -107,6 +113,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             TabPage9.Text = onlineVersion.ToString
@@ -120,6 +127,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             TabPage10.Text = onlineVersion.ToString
@@ -137,6 +145,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             offerbutton.Text = onlineVersion.ToString
@@ -151,6 +160,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             offeralert.Text = onlineVersion.ToString
@@ -165,6 +175,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             TabPage11.Text = onlineVersion.ToString
@@ -202,6 +213,7 @@ Partial Public Class Form1
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
             onlineVersion = ResponseStream.ReadToEnd
+            ResponseStream.Close()
             AppVersion = Application.ProductVersion
 
             If onlineVersion.Contains(AppVersion) Then
@@ -227,12 +239,13 @@ Partial Public Class Form1
                         Dim Response As System.Net.HttpWebResponse = Request.GetResponse
                         Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
                         onlineVersion = ResponseStream.ReadToEnd
+                        ResponseStream.Close()
                         AppVersion = str
 
                         If IsProcessRunning("Database Downloader") Then
 
                         Else
-                            If AppVersion < onlineVersion Then
+                            If OlderVersion(AppVersion, onlineVersion) Then
                                 MessageBox.Show("There is an update for Raven Security Database! Please close Raven Security.", "New Version!", MessageBoxButtons.OK, MessageBoxIcon.Information)
                                 Process.Start(IO.Path.Combine(Application.StartupPath, "Database Downloader.exe"))
                             End If
@@ -271,15 +284,15 @@ Partial Public Class Form1
 
             Try
                 Dim tb2 As New TextBox()
-                Dim vir As String = My.Computer.FileSystem.ReadAllText("viruslist.dat")
+                Dim vir As String = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
                 ProgressBar1.Increment(1)
                 detected.Text = (Quarantine.ListBox2.Items.Count)
                 files.Text = ProgressBar1.Value
                 tb2.Text = vir.ToString
                 Dim cryp As New MD5CryptoServiceProvider
-                Dim stream As New FileStream(ListBox1.SelectedItem, FileMode.Open, FileAccess.Read, FileShare.Read, 8192)
-                cryp.ComputeHash(stream)
-                stream.Close()
+                Using stream As New FileStream(ListBox1.SelectedItem, FileMode.Open, FileAccess.Read, FileShare.Read, 8192)
+                    cryp.ComputeHash(stream)
+                End Using
                 Dim hashes() As Byte = cryp.Hash
                 Dim sb As New StringBuilder
                 Dim bt As Byte
@@ -309,6 +322,12 @@ Partial Public Class Form1
                     NotifyIcon1.ShowBalloonTip(10000)
                 End If
             Catch ex As Exception
+                'A file that can't be read is logged as not checked; without the virus list no file can be checked, so the scan stops
+                WriteToLog("Could not scan " & ListBox1.SelectedItem & ": " & ex.Message & " @ " & Now())
+                If Not File.Exists(Application.StartupPath & "\viruslist.dat") Then
+                    Timer1.Stop()
+                    MsgBox("Raven Security could not read its virus database!" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
+                End If
             End Try
         Else
 
@@ -325,13 +344,13 @@ Partial Public Class Form1
             ProgressBar1.Value = 0
             'No threat state only when nothing was detected; a scan that found something keeps its warning
             If Quarantine.ListBox2.Items.Count = 0 Then
-            notifyscan.NotificationType = NotificationBox.Type.Success
-            notifyscan.Text = "Raven Security did not find any potentially unwanted folders, files, objects, or material on your computer! Congragulations you are free of any virus's known in our database!"
-            bad.Visible = False
-            good.Visible = True
-            scan.Visible = False
-            caution.Visible = False
-            notifyscan.Visible = True
+                notifyscan.NotificationType = NotificationBox.Type.Success
+                notifyscan.Text = "Raven Security did not find any potentially unwanted folders, files, objects, or material on your computer! Congragulations you are free of any virus's known in our database!"
+                bad.Visible = False
+                good.Visible = True
+                scan.Visible = False
+                caution.Visible = False
+                notifyscan.Visible = True
                 settingsanimate.Visible = False
                 MsgBox("No Threats were detected", MsgBoxStyle.Information)
                 WriteToLog("No Threats were detected @ " & Now())
@@ -434,7 +453,7 @@ Partial Public Class Form1
         scan.Visible = True
         caution.Visible = False
         FolderBrowserDialog1.Description = "Select A Folder To Scan!"
-        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.ShowDialog() <> DialogResult.OK Then Return
         ListBox1.Items.Clear()
         Quarantine.ListBox2.Items.Clear()
         FlatTabControl5.SelectedTab = TabPage19

@@ -88,6 +88,9 @@ Partial Public Class Form1
                 caution.Visible = False
             End If
         Catch ex As Exception
+            ' A file that can't be deleted stops Delete All and is reported; it stays listed.
+            Timer2.Stop()
+            MsgBox("Threat could not be removed!" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -98,7 +101,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub q_Tick(sender As System.Object, e As System.EventArgs) Handles q.Tick
-        ' This scans a fixed path on the UI thread at every tick.
+        ' Each start of the timer lists a fixed path once, on the UI thread.
+        q.Stop()
         scanSubfolders("C:\Windows\System32", ListBox1)
     End Sub
 
@@ -113,18 +117,15 @@ Partial Public Class Form1
     End Sub
 
     Private Sub cust_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles cust.DoWork
-        ' This is a Shared property of Control. Setting it turns off cross-thread checks for every
-        ' control in the process, so scanSubfolders and the label below can touch UI controls from
-        ' the worker thread.
-        CheckForIllegalCrossThreadCalls = False
+        ' scanSubfolders and the label below reach the UI controls through Invoke, on the UI thread.
         ' These flags are set from inside DoWork, after RunWorkerAsync has already started.
         ' ReportProgress and CancelAsync throw InvalidOperationException if called while the
         ' matching flag is still False.
         cust.WorkerReportsProgress = True
         cust.WorkerSupportsCancellation = True
         scanSubfolders(FolderBrowserDialog1.SelectedPath, ListBox1)
-        ' This runs only after scanSubfolders returns, still on the worker thread.
-        FlatLabel10.Text = "Custom Scan"
+        ' This runs only after scanSubfolders returns.
+        Invoke(Sub() FlatLabel10.Text = "Custom Scan")
     End Sub
 
     Private Sub Timer3_Tick(sender As System.Object, e As System.EventArgs) Handles Timer3.Tick
@@ -132,18 +133,17 @@ Partial Public Class Form1
     End Sub
 
     Private Sub quick_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles quick.DoWork
-        CheckForIllegalCrossThreadCalls = False
         quick.WorkerSupportsCancellation = True
         quick.WorkerReportsProgress = True
         scanSubfolders("C:\Windows\System32", ListBox1)
     End Sub
 
     Private Sub full_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles full.DoWork
-        CheckForIllegalCrossThreadCalls = False
         full.WorkerSupportsCancellation = True
         full.WorkerReportsProgress = True
         ' Only drive C is scanned, starting at its root.
         scanSubfolders("C:\", ListBox1)
+        e.Cancel = full.CancellationPending
     End Sub
 
     Private Sub Quicksc_Changed(sender As System.Object, e As System.IO.FileSystemEventArgs) Handles Quicksc.Changed
@@ -159,10 +159,9 @@ Partial Public Class Form1
             OpenFileDialog1.FileName = ""
             ' The TextBox is used only to hold the signature text and is never added to a form.
             Dim sfile As New TextBox
-            ' A relative path resolves against the current working directory, not the executable's
-            ' folder. The list is re-read on every event. If the file is missing, ReadAllText
-            ' throws and the empty Catch drops the event.
-            sfile.Text = My.Computer.FileSystem.ReadAllText("viruslist.dat").ToString
+            ' The list beside the program (where Database Downloader puts it) is re-read on every
+            ' event. If the file is missing, ReadAllText throws and the empty Catch drops the event.
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
             Dim arrbHash As Byte()
@@ -171,7 +170,9 @@ Partial Public Class Form1
             ' writing. In that case the exception is swallowed and the change is only listed, not
             ' checked.
             objFileStream = New System.IO.FileStream(e.FullPath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
-            objMD5Hasher.ComputeHash(objFileStream)
+            Using objFileStream
+                objMD5Hasher.ComputeHash(objFileStream)
+            End Using
             arrbHash = objMD5Hasher.Hash
             Dim ObjStrBuilder As New System.Text.StringBuilder
             ' Each byte becomes two uppercase hex digits, e.g. 10 becomes "0A". The 16-byte MD5
@@ -179,7 +180,6 @@ Partial Public Class Form1
             For Each arrbByte In arrbHash
                 ObjStrBuilder.Append(String.Format("{0:X2}", arrbByte))
             Next
-            objFileStream.Close()
             ' String.Contains is an ordinal, case-sensitive substring test against the whole file.
             ' Signatures must be stored as uppercase hex to match the X2 format above.
             If sfile.Text.Contains(ObjStrBuilder.ToString()) Then
@@ -202,7 +202,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText("viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -210,13 +210,14 @@ Partial Public Class Form1
             Dim arrbByte As Byte
 
             objFileStream = New System.IO.FileStream(e.FullPath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
-            objMD5Hasher.ComputeHash(objFileStream)
+            Using objFileStream
+                objMD5Hasher.ComputeHash(objFileStream)
+            End Using
             arrbHash = objMD5Hasher.Hash
             Dim ObjStrBuilder As New System.Text.StringBuilder
             For Each arrbByte In arrbHash
                 ObjStrBuilder.Append(String.Format("{0:X2}", arrbByte))
             Next
-            objFileStream.Close()
             If sfile.Text.Contains(ObjStrBuilder.ToString()) Then
                 OpenFileDialog1.FileName = e.FullPath
                 Detect.Show()
@@ -238,7 +239,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText("viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -248,13 +249,14 @@ Partial Public Class Form1
             ' After a delete the path normally no longer exists, so Open throws and only the
             ' ListBox3 entry above is recorded.
             objFileStream = New System.IO.FileStream(e.FullPath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
-            objMD5Hasher.ComputeHash(objFileStream)
+            Using objFileStream
+                objMD5Hasher.ComputeHash(objFileStream)
+            End Using
             arrbHash = objMD5Hasher.Hash
             Dim ObjStrBuilder As New System.Text.StringBuilder
             For Each arrbByte In arrbHash
                 ObjStrBuilder.Append(String.Format("{0:X2}", arrbByte))
             Next
-            objFileStream.Close()
             If sfile.Text.Contains(ObjStrBuilder.ToString()) Then
                 OpenFileDialog1.FileName = e.FullPath
                 Detect.Show()
@@ -283,7 +285,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText("viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -291,13 +293,14 @@ Partial Public Class Form1
             Dim arrbByte As Byte
 
             objFileStream = New System.IO.FileStream(e.FullPath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read, 8192)
-            objMD5Hasher.ComputeHash(objFileStream)
+            Using objFileStream
+                objMD5Hasher.ComputeHash(objFileStream)
+            End Using
             arrbHash = objMD5Hasher.Hash
             Dim ObjStrBuilder As New System.Text.StringBuilder
             For Each arrbByte In arrbHash
                 ObjStrBuilder.Append(String.Format("{0:X2}", arrbByte))
             Next
-            objFileStream.Close()
             If sfile.Text.Contains(ObjStrBuilder.ToString()) Then
                 OpenFileDialog1.FileName = e.FullPath
                 Detect.Show()
@@ -324,7 +327,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub f_Tick(sender As System.Object, e As System.EventArgs) Handles f.Tick
-        ' This scans the root of drive C on the UI thread at every tick.
+        ' Each start of the timer lists the root of drive C once, on the UI thread.
+        f.Stop()
         scanSubfolders("C:\", ListBox1)
     End Sub
 
@@ -380,6 +384,7 @@ Partial Public Class Form1
             Dim response As System.Net.HttpWebResponse = request.GetResponse()
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
+            sr.Close()
             Dim versionNumber As String = Application.ProductVersion
             Dim link As Uri = Nothing
             ' The server text is trimmed to drop trailing whitespace and newlines. Only an
@@ -400,6 +405,7 @@ Partial Public Class Form1
             Dim response As System.Net.HttpWebResponse = request.GetResponse()
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
+            sr.Close()
             Dim versionNumber As String = Application.ProductVersion
             Dim link As Uri = Nothing
             If Uri.TryCreate(v.ToString.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
@@ -417,6 +423,7 @@ Partial Public Class Form1
             Dim response As System.Net.HttpWebResponse = request.GetResponse()
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
+            sr.Close()
             Dim versionNumber As String = Application.ProductVersion
             ' The offer text is shown exactly as the server returns it.
             offertextbox.Text = v.ToString
@@ -554,15 +561,13 @@ Partial Public Class Form1
                         Dim response As System.Net.HttpWebResponse = request.GetResponse()
                         Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
                         v = sr.ReadToEnd
+                        sr.Close()
 
                         Version = from0to9
 
 
-                        ' Both sides are strings, so this compares them character by character,
-                        ' not as numbers. "9" < "10" is False because '9' sorts after '1', so the
-                        ' local and server versions must have the same width and format, trailing
-                        ' newlines included.
-                        If Version < v Then
+                        ' The versions are compared part by part as numbers ("9" before "10").
+                        If OlderVersion(Version, v) Then
                             MessageBox.Show("There is an update for Raven Security Database! Please close Raven Security.", "New Version!", MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                             ' The downloader is started right after the user dismisses the message

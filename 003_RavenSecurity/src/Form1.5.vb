@@ -156,9 +156,9 @@ Partial Public Class Form1
         good.Visible = False
         scan.Visible = True
         caution.Visible = False
-        scanSubfolders(Environment.SystemDirectory + "\Microsoft.NET", ListBox1)
+        scanSubfolders(Environment.GetFolderPath(Environment.SpecialFolder.Windows) + "\Microsoft.NET", ListBox1)
         scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Programs, ListBox1)
-        scanSubfolders(Environment.SystemDirectory + "\Media", ListBox1)
+        scanSubfolders(Environment.GetFolderPath(Environment.SpecialFolder.Windows) + "\Media", ListBox1)
         scanSubfolders(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData, ListBox1)
         FlatLabel10.Text = ".NET Scan"
         FlatTabControl5.SelectedTab = TabPage19

@@ -111,8 +111,9 @@ Partial Public Class Form1
                         Dim ResponseVirusDBVersion As HttpWebResponse = RequestVirusDBVersion.GetResponse
                         Dim ReadVirusDBVersion As New StreamReader(ResponseVirusDBVersion.GetResponseStream)
                         InternetVirusDBVersions = ReadVirusDBVersion.ReadToEnd
-                        Select Case VirusDBVersions
-                            Case Is < InternetVirusDBVersions
+                        ReadVirusDBVersion.Close()
+                        Select Case True
+                            Case OlderVersion(VirusDBVersions, InternetVirusDBVersions)
                                 'Virus Database Downloader Call
                                 MessageBox.Show("There is an update for Raven Security Database! Please close Raven Security.", "New Version!", MessageBoxButtons.OK, MessageBoxIcon.Asterisk)
                                 Process.Start(IO.Path.Combine(Application.StartupPath, "Database Downloader.exe"))

@@ -24,19 +24,30 @@ Partial Public Class Form1
         FlatButton11_Click(FlatButton11, EventArgs.Empty)
     End Sub
 
-    'Adds every file in the folder and in all of its subfolders to the list.
-    'A folder that is missing or can't be read is passed over.
+    'Adds every file in the folder and in all of its subfolders to the list (from a scan worker through Invoke).
+    'A folder that is missing or can't be read is passed over. On the UI thread the window keeps answering between folders.
     Private Sub scanSubfolders(ByVal FolderLocation As String, ByVal lstbx As ListBox)
         Try
             For Each FileName As String In Directory.GetFiles(FolderLocation)
-                lstbx.Items.Add(FileName)
+                If lstbx.InvokeRequired Then lstbx.Invoke(Sub() lstbx.Items.Add(FileName)) Else lstbx.Items.Add(FileName)
             Next
+            If Not lstbx.InvokeRequired Then Application.DoEvents()
             For Each SubFolder As String In Directory.GetDirectories(FolderLocation)
                 scanSubfolders(SubFolder, lstbx)
             Next
         Catch ex As Exception
         End Try
     End Sub
+
+    'True when the local version is older than the server's: dotted numbers compared part by part as numbers ("9" before "10", "1.0.9" before "1.0.10"), white space and line ends passed over.
+    Private Function OlderVersion(ByVal local As String, ByVal online As String) As Boolean
+        Dim a = local.Trim.Split("."c), b = online.Trim.Split("."c)
+        For i = 0 To Math.Max(a.Length, b.Length) - 1
+            Dim x = If(i < a.Length, Val(a(i)), 0), y = If(i < b.Length, Val(b(i)), 0)
+            If x <> y Then Return x < y
+        Next
+        Return False
+    End Function
 
     'Appends a line to Log\Log.txt in the program's folder (the file View Log File opens).
     Public Sub WriteToLog(ByVal Text As String)

@@ -3,12 +3,12 @@ Public Class Quarantine
     Private Sub FlatButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FlatButton2.Click
         Try
             ' Deleted before unlisting, so a failed delete keeps the entry; any error, including
-            ' no selection, is silently ignored.
+            ' no selection, is reported.
             Kill(ListBox2.SelectedItem)
             ListBox2.Items.Remove(ListBox2.SelectedItem)
             MsgBox("Threat Was Removed Successfully!", MsgBoxStyle.Information)
         Catch ex As Exception
-            'Just As Fallback
+            MsgBox("Threat could not be removed!" & vbNewLine & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -161,9 +161,40 @@ Public Class ScanTests
         Assert.Empty(quarantine.ListBox2.Items)
         Assert.False(File.Exists(found(0)) OrElse File.Exists(found(1)))
         Assert.StartsWith("Virus removed @ ", File.ReadAllLines(log).Last())
+
+        ' What can't be deleted is reported: Remove with nothing selected, and Delete All, which stops.
+        Assert.StartsWith("Raven Security: Threat could not be removed!", Boxes(Sub() Click(quarantine.FlatButton2)).Single())
+        quarantine.ListBox2.Items.Add(found(0))
+        texts = Boxes(Sub()
+                          Click(quarantine.FlatButton1)
+                          WaitFor(Function() Not form.Timer2.Enabled)
+                      End Sub)
+        Assert.StartsWith("Raven Security: Threat could not be removed!", texts.Single())
+        Assert.Equal({found(0)}, quarantine.ListBox2.Items.Cast(Of String))
         Click(quarantine.FlatButton3)
         Assert.True(quarantine.IsDisposed)
         Program.MyProject.Forms.Detect.Close()
+    End Sub
+
+    <Fact>
+    Public Sub ScanReadsTheVirusListBesideTheProgramAndStopsWithoutIt()
+        Dim list = Path.Combine(Folder, "viruslist.dat")
+        File.WriteAllText(Path.Combine(work, "eicar.com"), Eicar)
+        Try
+            ' Started from another folder, the scan still finds what the list names.
+            Environment.CurrentDirectory = temp
+            TargetScan(work)
+            Assert.Equal({"Raven Security: Finished Scanning"}, Finish())
+            Assert.Contains(Path.Combine(work, "eicar.com"), Program.MyProject.Forms.Quarantine.ListBox2.Items.Cast(Of String))
+            ' Without the list nothing is checked: the scan stops and says so, and the log names the file.
+            File.Move(list, list & ".away")
+            TargetScan(work)
+            Assert.StartsWith("Raven Security: Raven Security could not read its virus database!", Finish().Single())
+            Assert.StartsWith("Could not scan " & form.ListBox1.Items(0), File.ReadAllLines(log).Last())
+        Finally
+            Environment.CurrentDirectory = Folder
+            If File.Exists(list & ".away") Then File.Move(list & ".away", list)
+        End Try
     End Sub
 
     <Fact>

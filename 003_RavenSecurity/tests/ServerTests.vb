@@ -99,6 +99,11 @@ Public Class ServerTests
             ' (Contains: a refresh that an earlier start began may also check meanwhile.)
             Assert.Contains("New Version!: There is an update for Raven Security Database! Please close Raven Security.", Boxes(Sub() Click(form.ButtonBlue2)))
             Assert.True(WaitFor(Function() File.Exists(started), 5000))
+            ' The versions are numbers: 10 is newer than 9, and the served line end counts for nothing.
+            File.Delete(started)
+            Versions("9", "10" & vbLf)
+            Assert.Contains("New Version!: There is an update for Raven Security Database! Please close Raven Security.", Boxes(Sub() Click(form.ButtonBlue2)))
+            Assert.True(WaitFor(Function() File.Exists(started), 5000))
 
             File.Delete(Path.Combine(ServerData(), "Server_Data", "Raven", "Database_Version.txt"))
             Assert.Contains(Boxes(Sub() Click(form.ButtonBlue2)), Function(t) t.StartsWith("Something Went Wrong!: Something happened while gathering information for the update!") AndAlso t.Contains("(404) Not Found"))
