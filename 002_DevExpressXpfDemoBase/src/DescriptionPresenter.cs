@@ -84,9 +84,9 @@ namespace DevExpress.Xpf.DemoBase {
             double lines = ((FrameworkElement)sender).ActualHeight / linesHeight;
             // The result equals ceiling(lines) - 1. At 16 px, a height of 100 gives 6.25, which
             // becomes 6. A height of 96 gives exactly 6.0, which becomes 5. A height of 0 gives
-            // -1, and appending -1 images adds none.
+            // 0, not -1.
             int currentLinesCount = (int)System.Math.Round(lines);
-            currentLinesCount = lines > currentLinesCount ? currentLinesCount : currentLinesCount - 1;
+            currentLinesCount = lines > currentLinesCount ? currentLinesCount : System.Math.Max(currentLinesCount - 1, 0);
             // A forced call clears and redraws from scratch. Otherwise only the difference is
             // added or removed.
             if(isForceCall) {

@@ -341,20 +341,19 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
         #region NavigatorControl
 
         /// <summary>
-        /// Hit testing is switched off before LoadDemo; if CanLeave refuses, LoadDemo returns early
-        /// and does not restore it.
+        /// LoadDemo switches hit testing off only once CanLeave agrees. A selection equal to the
+        /// current demo, as set by OnDemoValuableInfoDemoDescriptionChanged, loads nothing.
         /// </summary>
         static void OnDemoNavigatonControlSelectedValueChanged(object sender, EventArgs e)
         {
-            Parts.DemoMainControl.IsHitTestVisible = false;
             Parts.DemoNavigatorControl.IsNavigatorVisible = false;
-            LoadDemo(Parts.DemoNavigatorControl.SelectedValue);
+            if (Parts.DemoNavigatorControl.SelectedValue != Parts.DemoValuableInfo.DemoDescription)
+                LoadDemo(Parts.DemoNavigatorControl.SelectedValue);
         }
 
         /// <summary>
-        /// Keeps the navigator selection in step with the loaded demo; when the value equals the
-        /// current demo, LoadDemo(DemoDescription) still runs, since only the string overload
-        /// compares.
+        /// Keeps the navigator selection in step with the loaded demo; the selection handler then
+        /// sees the current demo and does not load it again.
         /// </summary>
         static void OnDemoValuableInfoDemoDescriptionChanged(object sender, EventArgs e)
         {

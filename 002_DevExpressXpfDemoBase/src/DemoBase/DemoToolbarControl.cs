@@ -89,7 +89,12 @@ namespace DevExpress.Xpf.DemoBase.DemoBase {
 		}
 		bool maximized;
 		public event EventHandler CenterItemsDisplacementChanged;
+		/// <summary>
+		/// Before the template is applied there is no toolbar to move the selection in.
+		/// </summary>
 		private void RaiseSelectedViewChanged(DependencyPropertyChangedEventArgs e) {
+			if(toolbar == null)
+				return;
 			switch ((DemoModuleView)e.NewValue) {
 				case DemoModuleView.Code:
 					toolbar.SelectRadioItem(codeItem, false);

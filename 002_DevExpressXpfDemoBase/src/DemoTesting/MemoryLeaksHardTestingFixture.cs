@@ -28,8 +28,9 @@ namespace DevExpress.Xpf.DemoBase.DemoTesting {
 			// 51,000 KB baseline gives a difference of 1,400.
 			double memorySize = (double)GC.GetTotalMemory(true) / 1024;
 			DemoDescription demo = (DemoDescription)args.DemoHandle;
-			if(demo != null) {
-				AssertLog.IsTrue(memorySize - freeMemorySize > 1024, string.Format("Memory leaks in module: {0}", demo.Title));
+			// The first unload has no baseline yet and is not checked.
+			if(demo != null && freeMemorySize > 0) {
+				AssertLog.IsTrue(memorySize - freeMemorySize <= 1024, string.Format("Memory leaks in module: {0}", demo.Title));
 			}
 			// The baseline advances on every unload, including ones with no demo handle.
 			freeMemorySize = memorySize;

@@ -108,13 +108,18 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         }
         static void OnSignalPropertyChanged(DependencyObject d, DependencyPropertyChangedEventArgs e) {
             // An old value of null means this is the first assignment, which registers the
-            // element. Setting the value back to null unregisters it.
+            // element. Setting the value back to null unregisters it. Removing before adding keeps
+            // a single Loaded/Unloaded pair, and none once unregistered.
             if(e.OldValue == null)
                 destinationsList.Add(d);
             var item = d as FrameworkElement;
             if(item != null) {
-                item.Unloaded += new RoutedEventHandler(OnElementUnloaded);
-                item.Loaded += new RoutedEventHandler(OnElementLoaded);
+                item.Unloaded -= OnElementUnloaded;
+                item.Loaded -= OnElementLoaded;
+                if(e.NewValue != null) {
+                    item.Unloaded += new RoutedEventHandler(OnElementUnloaded);
+                    item.Loaded += new RoutedEventHandler(OnElementLoaded);
+                }
             }
             if(e.NewValue == null)
                 destinationsList.Remove((DependencyObject)d);

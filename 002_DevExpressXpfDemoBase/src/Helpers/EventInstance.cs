@@ -22,8 +22,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         public Func<UIElement> GetUIElementDelegate { get; private set; }
         public UIElement UIElement { get; private set; }
         public override void AddHandler(EventHandler handler) {
-            // The element is fetched anew on each add and kept for the matching remove, which
-            // clears it.
+            // The element is fetched anew on each add and kept for the removes.
             this.UIElement = GetUIElementDelegate();
             RoutedEventHandler routedEventHandler = handlers.Convert(handler);
             this.UIElement.AddHandler(RoutedEvent, routedEventHandler, false);
@@ -31,7 +30,6 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         public override void RemoveHandler(EventHandler handler) {
             RoutedEventHandler routedEventHandler = this.handlers.Release(handler);
             this.UIElement.RemoveHandler(RoutedEvent, routedEventHandler);
-            this.UIElement = null;
         }
         RoutedEventHandler CreateRoutedEventHandler(EventHandler eventHandler) {
             // Sender and routed args are passed through unchanged; RoutedEventArgs is accepted as

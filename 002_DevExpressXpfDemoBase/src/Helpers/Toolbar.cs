@@ -180,9 +180,9 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         }
         double CalculateSelectionWayLength() {
             // Marker origin in the selected item's coordinates: X = 30 with a 100-wide marker and
-            // an 80-wide item gives 30 + 20 * 1.5 = 60.
+            // an 80-wide item gives 30 + 20 / 2 = 40, which centres the marker over the item.
             double selectionXCoord = selection.TransformToVisual(selectedRadioItem).Transform(new Point(0, 0)).X;
-            return selectionXCoord + (selection.ActualWidth - selectedRadioItem.ActualWidth) * 1.5;
+            return selectionXCoord + (selection.ActualWidth - selectedRadioItem.ActualWidth) / 2;
         }
         void UpdateLayoutForSelection() {
             if (selection == null || selectedRadioItem == null) return;

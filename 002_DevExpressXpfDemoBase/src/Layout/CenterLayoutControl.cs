@@ -263,7 +263,7 @@ namespace DevExpress.Xpf.DemoBase.Layout {
 		/// <summary>
 		/// Lifts the additional area so it fits the container. For example, with a shaft 800 high,
 		/// a bottom margin of 20 and a usable container height of 600, the lift becomes 780 - 600 =
-		/// 180; content 900 high then gets ScaleX = 600 / 900 ≈ 0.67.
+		/// 180; content 900 high then gets ScaleY = 600 / 900 ≈ 0.67.
 		/// </summary>
 		void UpdateAdditionalContentPosition() {
 			double containerHeight = ((FrameworkElement)container).ActualHeight - RootElementHelper.WindowHeightAdjustment;
@@ -275,7 +275,7 @@ namespace DevExpress.Xpf.DemoBase.Layout {
 				containerHeight = additionalContentPresenter.MinHeight - additionalContentPresenter.Margin.Bottom;
 			additionalContentLift.Height = liftShaftHeight > containerHeight ? liftShaftHeight - containerHeight : 0;
 			if(additionalContentHeight > containerHeight) {
-				((ScaleTransform)additionalContentPresenter.RenderTransform).ScaleX = containerHeight / additionalContentHeight;
+				((ScaleTransform)additionalContentPresenter.RenderTransform).ScaleY = containerHeight / additionalContentHeight;
 			}
 		}
 		void OnSizeChanged(object sender, SizeChangedEventArgs e) {
