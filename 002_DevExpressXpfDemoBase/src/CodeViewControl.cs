@@ -182,14 +182,14 @@ namespace DevExpress.Xpf.DemoBase {
 				codeSelection.Select(startPoint, endPoint);
 				return;
 			}
-			// After a mismatch, scanning goes on past the mismatched character. It stops when
+			// After a mismatch, scanning goes on from the character after the start. It stops when
 			// AreEqual reaches the document end and leaves the pointer where it was.
 			if(startPoint != endPoint)
 				FindSelection(endPoint, false);
 		}
 		/// <summary>
 		/// Moves codeSelection over each step, and that is the presenter's own selection. On a
-		/// mismatch, ptr moves past the failed step. At the document end, ptr stays put and the
+		/// mismatch, ptr moves one step past its start. At the document end, ptr stays put and the
 		/// selection is emptied.
 		/// </summary>
 		bool AreEqual(string str, ref TextPointer ptr) {
@@ -204,7 +204,7 @@ namespace DevExpress.Xpf.DemoBase {
 				}
 				codeSelection.Select(prevPtr, next);
 				if(string.IsNullOrEmpty(codeSelection.Text) || str[i] != codeSelection.Text.ToLowerInvariant()[0]) {
-					ptr = next;
+					ptr = ptr.GetNextInsertionPosition(LogicalDirection.Forward);
 					return false;
 				}
 			}

@@ -69,7 +69,7 @@ namespace DevExpress.Xpf.DemoBase {
         }
 
         public GroupDescription CurrentGroup {
-            get { return CurrentDemo.ModuleGroup; }
+            get { return CurrentDemo == null ? null : CurrentDemo.ModuleGroup; }
         }
 
         public DemoDescription CurrentDemo {

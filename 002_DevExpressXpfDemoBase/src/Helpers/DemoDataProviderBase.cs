@@ -56,7 +56,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         }
         static DataSet LoadDataFromXml(Assembly dataAssembly, string xmlName) {
             DataSet ds = new DataSet();
-            Stream stream = AssemblyHelper.GetResourceStream(dataAssembly, xmlName, true);
+            using(Stream stream = AssemblyHelper.GetResourceStream(dataAssembly, xmlName, true))
 #if SL
             if(false) { 
 #else
@@ -71,10 +71,11 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         }
         static DataSet LoadDataFromMDB(string mdbFileName, ILoadDataAction loadDataAction) {
             DataSet ds = new DataSet();
-            OleDbConnection connection = new OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + mdbFileName);
-            OleDbDataAdapter adapter = new OleDbDataAdapter();
-            adapter.MissingSchemaAction = MissingSchemaAction.AddWithKey;
-            loadDataAction.LoadData(ds, adapter, connection);
+            using(OleDbConnection connection = new OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + mdbFileName))
+            using(OleDbDataAdapter adapter = new OleDbDataAdapter()) {
+                adapter.MissingSchemaAction = MissingSchemaAction.AddWithKey;
+                loadDataAction.LoadData(ds, adapter, connection);
+            }
             return ds;
         }
     }

@@ -56,7 +56,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             this.EventInfo.AddEventHandler(Sender, wrapper);
         }
         public override void RemoveHandler(EventHandler handler) {
-            Delegate wrapper = this.handlers.Convert(handler);
+            Delegate wrapper = this.handlers.Release(handler);
             this.EventInfo.RemoveEventHandler(Sender, wrapper);
         }
     }

@@ -99,7 +99,8 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
 						info.Arguments += (needSetCommandLineArguments ? " " : string.Empty) + paramString;
 					// Process.Start can return null when no new process is started;
 					// WaitForWindowAppears then returns at once.
-					WaitForWindowAppears(Process.Start(info));
+					using(Process process = Process.Start(info))
+						WaitForWindowAppears(process);
 				}
 				catch(Exception e) {
 					// Restores the cursor before the message box, so the box does not show the

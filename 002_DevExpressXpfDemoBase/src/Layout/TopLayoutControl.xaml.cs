@@ -147,6 +147,7 @@ namespace DevExpress.Xpf.DemoBase.Layout {
 			// UpdateHeader reads the widths of all four grids, so resize handlers are attached
 			// only when every one of them exists.
 			if(platformGrid != null && productGrid != null && demoGrid != null && homeGrid != null) {
+				homeGrid.SizeChanged += new SizeChangedEventHandler(OnGridSizeChanged);
 				platformGrid.SizeChanged += new SizeChangedEventHandler(OnGridSizeChanged);
 				productGrid.SizeChanged += new SizeChangedEventHandler(OnGridSizeChanged);
 				demoGrid.SizeChanged += new SizeChangedEventHandler(OnGridSizeChanged);
