@@ -136,9 +136,10 @@ namespace WindowsFormsApplication1
                     ORunning = true;
                 }
 
+                // A process name comes without its ".exe".
                 foreach (string file in ListOfVirusToScanFor.ToArray())
                 {
-                    if (process.ProcessName.ToLower() == file)
+                    if (process.ProcessName.ToLower() == Path.GetFileNameWithoutExtension(file))
                         ORunning = true;
                 }
             }
@@ -293,7 +294,8 @@ namespace WindowsFormsApplication1
                                     VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                     try
                                     {
-                                        Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                        Regedit.DeleteValue(regname);
+                                        break;
                                     }
                                     catch(Exception ex)
                                     {
@@ -306,7 +308,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -318,7 +321,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -328,7 +332,7 @@ namespace WindowsFormsApplication1
                         }
                     }
 
-                    Regedit = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System", true);
+                    Regedit = Registry.CurrentUser.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System");
                     // A zero re-enables Task Manager, Registry Editor and Folder Options. Hidden =
                     // 1 makes Explorer show hidden files again.
                     Regedit.SetValue("DisableTaskMgr", 0, RegistryValueKind.DWord);
@@ -349,7 +353,8 @@ namespace WindowsFormsApplication1
                                     VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                     try
                                     {
-                                        Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                        Regedit.DeleteValue(regname);
+                                        break;
                                     }
                                     catch(Exception ex)
                                     {
@@ -362,7 +367,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -374,7 +380,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -388,7 +395,7 @@ namespace WindowsFormsApplication1
                     // command prompt.
                     Process.Start("cmd.exe", "/c netsh interface tcp set global autotuninglevel=normal");
 
-                    Regedit = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System", true);
+                    Regedit = Registry.CurrentUser.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System");
                     Regedit.SetValue("DisableTaskMgr", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("DisableRegistryTools", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("NoFolderOptions", 0, RegistryValueKind.DWord);
@@ -415,7 +422,7 @@ namespace WindowsFormsApplication1
                 }
                 else//user not admin
                 {
-                    var Regedit = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System", true);
+                    var Regedit = Registry.CurrentUser.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System");
                     Regedit.SetValue("DisableTaskMgr", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("DisableRegistryTools", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("NoFolderOptions", 0, RegistryValueKind.DWord);
@@ -434,7 +441,8 @@ namespace WindowsFormsApplication1
                                     VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                     try
                                     {
-                                        Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                        Regedit.DeleteValue(regname);
+                                        break;
                                     }
                                     catch(Exception ex)
                                     {
@@ -447,7 +455,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -459,7 +468,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -579,8 +589,8 @@ namespace WindowsFormsApplication1
                     }
                 }
 
-                // A second pass over the Run keys removes entries whose data contains any VbList
-                // entry.
+                // A second pass over the Run keys removes entries whose data contains the extension
+                // of any VbList entry.
                 LabelNotification.Text = "Checking Registries.";
 
                 var reg = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run", true);
@@ -589,7 +599,7 @@ namespace WindowsFormsApplication1
                     string value = reg.GetValue(regname).ToString();
                     foreach (string temp in VbList.ToArray())
                     {
-                        if (value.Contains(temp))
+                        if (value.Contains(temp.TrimStart('*')))
                         {
                             try
                             {
@@ -615,7 +625,7 @@ namespace WindowsFormsApplication1
                         string value = muchine.GetValue(muRegname).ToString();
                         foreach (string temp in VbList.ToArray())
                         {
-                            if (value.Contains(temp))
+                            if (value.Contains(temp.TrimStart('*')))
                             {
                                 try
                                 {

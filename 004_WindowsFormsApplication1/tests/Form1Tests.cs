@@ -1,9 +1,11 @@
 using System;
 using System.Collections.Generic;
+using System.Diagnostics;
 using System.IO;
 using System.Linq;
 using System.Reflection;
 using System.Windows.Forms;
+using Microsoft.Win32;
 using WindowsFormsApplication1;
 using Xunit;
 
@@ -53,6 +55,22 @@ public class Form1Tests
         return seen;
     }
 
+    // A fresh folder, first on PATH, for the Windows programs that a scan starts: each is a shell
+    // script of the same name.
+    static string Bin()
+    {
+        string bin = Path.Combine(Path.GetTempPath(), "susb-bin-" + Guid.NewGuid().ToString("N"));
+        Directory.CreateDirectory(bin);
+        Environment.SetEnvironmentVariable("PATH", bin + ":" + Environment.GetEnvironmentVariable("PATH"));
+        return bin;
+    }
+
+    static void OnPath(string bin, string name, string script)
+    {
+        File.WriteAllText(Path.Combine(bin, name), "#!/bin/sh\n" + script + "\n");
+        Process.Start("chmod", "+x \"" + Path.Combine(bin, name) + "\"").WaitForExit();
+    }
+
     static ListView Drives(Form1 f) => Get<ListView>(f, "ListView1");
     static Button Btn(Form1 f, string name) => Get<Button>(f, name);
     static bool AllChecked(Form1 f) => Drives(f).Items.Cast<ListViewItem>().All(i => i.Checked);
@@ -89,6 +107,37 @@ public class Form1Tests
             Get<List<string>>(f, "ErrorList").Add("failed to scan 'E:\\'");
             Answering(() => Btn(f, "buttonScan").PerformClick());
             Assert.True(Btn(f, "buttonView").Visible);
+        }
+    }
+
+    [Fact]
+    public void Scan_WithAListedProcessRunning_EndsIt_DeletesItsFile_AndRemovesItsRunEntries()
+    {
+        // The Windows keys that the clean-up opens; the Policies\System key is absent, as usual.
+        const string Win = @"Software\Microsoft\Windows\CurrentVersion\";
+        var run = Registry.CurrentUser.CreateSubKey(Win + "Run");
+        Registry.LocalMachine.CreateSubKey(Win + "Run").Close();
+        Registry.LocalMachine.CreateSubKey(@"Software\Microsoft\Windows NT\CurrentVersion\Winlogon").Close();
+        string bin = Bin(), editor = Path.Combine(bin, "editor.exe");
+        OnPath(bin, "cmd.exe", "");
+        File.Copy("/bin/sleep", editor);
+        var p = Process.Start(new ProcessStartInfo(editor, "60") { UseShellExecute = false });
+        run.SetValue("editor.exe", editor);
+        run.SetValue("Updater", "wscript.exe \"C:\\Users\\u\\update.vbs\"");
+        try
+        {
+            using (var f = Start())
+                Answering(() => Btn(f, "buttonScan").PerformClick());
+            Assert.True(p.WaitForExit(5000));
+            Assert.False(File.Exists(editor));
+            Assert.Empty(Registry.CurrentUser.OpenSubKey(Win + "Run").GetValueNames());
+        }
+        finally
+        {
+            if (!p.HasExited) p.Kill();
+            Registry.CurrentUser.DeleteSubKeyTree(@"Software\Microsoft");
+            Registry.LocalMachine.DeleteSubKeyTree(@"Software\Microsoft");
+            Directory.Delete(bin, true);
         }
     }
 
