@@ -132,7 +132,14 @@ namespace WindowsFormsApplication1
                 // malware. Its image path is queued for deletion and ORunning is set.
                 if (process.ProcessName.StartsWith("tmp") && process.ProcessName.EndsWith(".tmp"))
                 {
-                    VirusPaths.Add(process.MainModule.FileName);
+                    try
+                    {
+                        VirusPaths.Add(process.MainModule.FileName);
+                    }
+                    catch (Exception ex)
+                    {
+                        ErrorList.Add("Failed to read the path of '" + process.ProcessName + "' because " + ex.Message);
+                    }
                     ORunning = true;
                 }
 
@@ -166,12 +173,13 @@ namespace WindowsFormsApplication1
                             ErrorCount++;
                             // On the first kill failure, explorer is ended and the kill is
                             // retried. On the second failure across the whole run, explorer is
-                            // restarted and the form closes.
+                            // restarted, the form closes and the scan stops.
                             if (ErrorCount == 2)
                             {
                                 MessageBox.Show(ex.Message + "This application is going to close, and try restarting your computer and run this application again, Sorry");
                                 Process.Start("Explorer.exe");
                                 Close();
+                                return;
                             }
                             logoff = true;
                         }
@@ -190,7 +198,7 @@ namespace WindowsFormsApplication1
                                 {
                                     // If an explorer process cannot be ended, the next one is
                                     // tried and no retry happens.
-                                    ErrorList.Add("Failed to end process '" + Path.GetFileName(ps.MainModule.FileName) + "' because " + ex.Message);
+                                    ErrorList.Add("Failed to end process '" + ps.ProcessName + "' because " + ex.Message);
                                     continue;
                                 }
                                 reTry = true;
@@ -254,8 +262,15 @@ namespace WindowsFormsApplication1
                     string shortP = process.Remove(process.Length - 4, 4);
                     foreach (Process p in Process.GetProcessesByName(shortP))
                     {
-                        if (File.Exists(p.MainModule.FileName))
-                            VirusPaths.Add(p.MainModule.FileName);
+                        try
+                        {
+                            if (File.Exists(p.MainModule.FileName))
+                                VirusPaths.Add(p.MainModule.FileName);
+                        }
+                        catch (Exception ex)
+                        {
+                            ErrorList.Add("Failed to read the path of '" + p.ProcessName + "' because " + ex.Message);
+                        }
 
                         try
                         {
@@ -263,7 +278,7 @@ namespace WindowsFormsApplication1
                         }
                         catch(Exception ex)
                         {
-                            ErrorList.Add("Failed to end process '" + Path.GetFileName(p.MainModule.FileName) + "' because " + ex.Message);
+                            ErrorList.Add("Failed to end process '" + p.ProcessName + "' because " + ex.Message);
                         }
                     }
                 }
