@@ -667,11 +667,12 @@ namespace WindowsFormsApplication1
             LabelNotification.Text = "Done Scanning there were " + VirusPaths.Count + " files found.";
             MessageBox.Show(LabelNotification.Text);
 
-            // Found paths and both scan flags are cleared so the next scan starts fresh. A forced
-            // scan therefore needs the In-depth checkbox toggled again. ErrorList and ErrorCount
-            // are kept.
+            // Found paths, both scan flags and ErrorCount are cleared so the next scan starts
+            // fresh. A forced scan therefore needs the In-depth checkbox toggled again. ErrorList
+            // is kept.
             VirusPaths = new List<string>();
             wsRunning = ORunning = false;
+            ErrorCount = 0;
             ListView1.Enabled = buttonScan.Enabled = true;
             buttonScan.Focus();
         }
