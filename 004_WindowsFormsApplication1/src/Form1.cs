@@ -346,6 +346,7 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
+                    Regedit.Close();
 
                     Regedit = Registry.CurrentUser.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System");
                     // A zero re-enables Task Manager, Registry Editor and Folder Options. Hidden =
@@ -405,6 +406,7 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
+                    Regedit.Close();
 
                     // Resets TCP receive-window autotuning to its normal level in a separate
                     // command prompt.
@@ -415,10 +417,12 @@ namespace WindowsFormsApplication1
                     Regedit.SetValue("DisableRegistryTools", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("NoFolderOptions", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("Hidden", 1, RegistryValueKind.DWord);
+                    Regedit.Close();
 
                     Regedit = Registry.LocalMachine.OpenSubKey("Software\\Microsoft\\Windows NT\\CurrentVersion\\Winlogon", true);
                     // Puts the Winlogon shell back to explorer.exe.
                     Regedit.SetValue("Shell", "explorer.exe");
+                    Regedit.Close();
 
                     LabelNotification.Text = "Accessing Windows Folders";
                     LabelNotification.Text = "Please wait...";
@@ -493,6 +497,7 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
+                    Regedit.Close();
                 }
             }
 
@@ -627,6 +632,7 @@ namespace WindowsFormsApplication1
                         }
                     }
                 }
+                reg.Close();
 
                 WindowsIdentity identity = WindowsIdentity.GetCurrent();
                 WindowsPrincipal pricipal = new WindowsPrincipal(identity);
@@ -653,6 +659,7 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
+                    muchine.Close();
                 }
             }
 
