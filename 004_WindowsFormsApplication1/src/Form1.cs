@@ -132,13 +132,21 @@ namespace WindowsFormsApplication1
                 // malware. Its image path is queued for deletion and ORunning is set.
                 if (process.ProcessName.StartsWith("tmp") && process.ProcessName.EndsWith(".tmp"))
                 {
-                    VirusPaths.Add(process.MainModule.FileName);
+                    try
+                    {
+                        VirusPaths.Add(process.MainModule.FileName);
+                    }
+                    catch (Exception ex)
+                    {
+                        ErrorList.Add("Failed to read the path of '" + process.ProcessName + "' because " + ex.Message);
+                    }
                     ORunning = true;
                 }
 
+                // A process name comes without its ".exe".
                 foreach (string file in ListOfVirusToScanFor.ToArray())
                 {
-                    if (process.ProcessName.ToLower() == file)
+                    if (process.ProcessName.ToLower() == Path.GetFileNameWithoutExtension(file))
                         ORunning = true;
                 }
             }
@@ -165,12 +173,13 @@ namespace WindowsFormsApplication1
                             ErrorCount++;
                             // On the first kill failure, explorer is ended and the kill is
                             // retried. On the second failure across the whole run, explorer is
-                            // restarted and the form closes.
+                            // restarted, the form closes and the scan stops.
                             if (ErrorCount == 2)
                             {
                                 MessageBox.Show(ex.Message + "This application is going to close, and try restarting your computer and run this application again, Sorry");
                                 Process.Start("Explorer.exe");
                                 Close();
+                                return;
                             }
                             logoff = true;
                         }
@@ -189,7 +198,7 @@ namespace WindowsFormsApplication1
                                 {
                                     // If an explorer process cannot be ended, the next one is
                                     // tried and no retry happens.
-                                    ErrorList.Add("Failed to end process '" + Path.GetFileName(ps.MainModule.FileName) + "' because " + ex.Message);
+                                    ErrorList.Add("Failed to end process '" + ps.ProcessName + "' because " + ex.Message);
                                     continue;
                                 }
                                 reTry = true;
@@ -253,8 +262,15 @@ namespace WindowsFormsApplication1
                     string shortP = process.Remove(process.Length - 4, 4);
                     foreach (Process p in Process.GetProcessesByName(shortP))
                     {
-                        if (File.Exists(p.MainModule.FileName))
-                            VirusPaths.Add(p.MainModule.FileName);
+                        try
+                        {
+                            if (File.Exists(p.MainModule.FileName))
+                                VirusPaths.Add(p.MainModule.FileName);
+                        }
+                        catch (Exception ex)
+                        {
+                            ErrorList.Add("Failed to read the path of '" + p.ProcessName + "' because " + ex.Message);
+                        }
 
                         try
                         {
@@ -262,7 +278,7 @@ namespace WindowsFormsApplication1
                         }
                         catch(Exception ex)
                         {
-                            ErrorList.Add("Failed to end process '" + Path.GetFileName(p.MainModule.FileName) + "' because " + ex.Message);
+                            ErrorList.Add("Failed to end process '" + p.ProcessName + "' because " + ex.Message);
                         }
                     }
                 }
@@ -293,7 +309,8 @@ namespace WindowsFormsApplication1
                                     VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                     try
                                     {
-                                        Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                        Regedit.DeleteValue(regname);
+                                        break;
                                     }
                                     catch(Exception ex)
                                     {
@@ -306,7 +323,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -318,7 +336,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -327,8 +346,9 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
+                    Regedit.Close();
 
-                    Regedit = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System", true);
+                    Regedit = Registry.CurrentUser.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System");
                     // A zero re-enables Task Manager, Registry Editor and Folder Options. Hidden =
                     // 1 makes Explorer show hidden files again.
                     Regedit.SetValue("DisableTaskMgr", 0, RegistryValueKind.DWord);
@@ -349,7 +369,8 @@ namespace WindowsFormsApplication1
                                     VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                     try
                                     {
-                                        Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                        Regedit.DeleteValue(regname);
+                                        break;
                                     }
                                     catch(Exception ex)
                                     {
@@ -362,7 +383,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -374,7 +396,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -383,20 +406,23 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
+                    Regedit.Close();
 
                     // Resets TCP receive-window autotuning to its normal level in a separate
                     // command prompt.
                     Process.Start("cmd.exe", "/c netsh interface tcp set global autotuninglevel=normal");
 
-                    Regedit = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System", true);
+                    Regedit = Registry.CurrentUser.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System");
                     Regedit.SetValue("DisableTaskMgr", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("DisableRegistryTools", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("NoFolderOptions", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("Hidden", 1, RegistryValueKind.DWord);
+                    Regedit.Close();
 
                     Regedit = Registry.LocalMachine.OpenSubKey("Software\\Microsoft\\Windows NT\\CurrentVersion\\Winlogon", true);
                     // Puts the Winlogon shell back to explorer.exe.
                     Regedit.SetValue("Shell", "explorer.exe");
+                    Regedit.Close();
 
                     LabelNotification.Text = "Accessing Windows Folders";
                     LabelNotification.Text = "Please wait...";
@@ -415,7 +441,7 @@ namespace WindowsFormsApplication1
                 }
                 else//user not admin
                 {
-                    var Regedit = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System", true);
+                    var Regedit = Registry.CurrentUser.CreateSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Policies\\System");
                     Regedit.SetValue("DisableTaskMgr", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("DisableRegistryTools", 0, RegistryValueKind.DWord);
                     Regedit.SetValue("NoFolderOptions", 0, RegistryValueKind.DWord);
@@ -434,7 +460,8 @@ namespace WindowsFormsApplication1
                                     VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                     try
                                     {
-                                        Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                        Regedit.DeleteValue(regname);
+                                        break;
                                     }
                                     catch(Exception ex)
                                     {
@@ -447,7 +474,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -459,7 +487,8 @@ namespace WindowsFormsApplication1
                                 VirusPaths.Add(Regedit.GetValue(regname).ToString());
                                 try
                                 {
-                                    Regedit.DeleteValue(Regedit.GetValue(regname).ToString());
+                                    Regedit.DeleteValue(regname);
+                                    break;
                                 }
                                 catch (Exception ex)
                                 {
@@ -468,6 +497,7 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
+                    Regedit.Close();
                 }
             }
 
@@ -579,8 +609,8 @@ namespace WindowsFormsApplication1
                     }
                 }
 
-                // A second pass over the Run keys removes entries whose data contains any VbList
-                // entry.
+                // A second pass over the Run keys removes entries whose data contains the extension
+                // of any VbList entry.
                 LabelNotification.Text = "Checking Registries.";
 
                 var reg = Registry.CurrentUser.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run", true);
@@ -589,7 +619,7 @@ namespace WindowsFormsApplication1
                     string value = reg.GetValue(regname).ToString();
                     foreach (string temp in VbList.ToArray())
                     {
-                        if (value.Contains(temp))
+                        if (value.Contains(temp.TrimStart('*')))
                         {
                             try
                             {
@@ -602,6 +632,7 @@ namespace WindowsFormsApplication1
                         }
                     }
                 }
+                reg.Close();
 
                 WindowsIdentity identity = WindowsIdentity.GetCurrent();
                 WindowsPrincipal pricipal = new WindowsPrincipal(identity);
@@ -615,7 +646,7 @@ namespace WindowsFormsApplication1
                         string value = muchine.GetValue(muRegname).ToString();
                         foreach (string temp in VbList.ToArray())
                         {
-                            if (value.Contains(temp))
+                            if (value.Contains(temp.TrimStart('*')))
                             {
                                 try
                                 {
@@ -628,6 +659,7 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
+                    muchine.Close();
                 }
             }
 
@@ -642,11 +674,12 @@ namespace WindowsFormsApplication1
             LabelNotification.Text = "Done Scanning there were " + VirusPaths.Count + " files found.";
             MessageBox.Show(LabelNotification.Text);
 
-            // Found paths and both scan flags are cleared so the next scan starts fresh. A forced
-            // scan therefore needs the In-depth checkbox toggled again. ErrorList and ErrorCount
-            // are kept.
+            // Found paths, both scan flags and ErrorCount are cleared so the next scan starts
+            // fresh. A forced scan therefore needs the In-depth checkbox toggled again. ErrorList
+            // is kept.
             VirusPaths = new List<string>();
             wsRunning = ORunning = false;
+            ErrorCount = 0;
             ListView1.Enabled = buttonScan.Enabled = true;
             buttonScan.Focus();
         }
