@@ -13,7 +13,7 @@ Public Class databaseupdate
     End Sub
 
     Private Sub databaseupdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Timer1 keeps ticking until the virus list download completes and stops it.
+        ' Timer1's first tick starts the virus list download.
         Timer1.Start()
     End Sub
 
@@ -39,6 +39,7 @@ Public Class databaseupdate
                               ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         ' This also fires on failure or cancellation, so the store data download starts whatever
         ' the outcome.
+        CType(sender, System.Net.WebClient).Dispose()
         Timer1.Stop()
         Timer2.Start()
     End Sub
@@ -60,6 +61,7 @@ Public Class databaseupdate
 
     Private Sub client2_DownloadCompleted(ByVal sender As Object, _
                               ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
+        CType(sender, System.Net.WebClient).Dispose()
         Timer2.Stop()
         If GenesisProgressBar1.Value = 100 Then
             Me.Close()
@@ -71,6 +73,7 @@ Public Class databaseupdate
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
+        Timer1.Stop()
         Dim client1 As System.Net.WebClient = New System.Net.WebClient
         client1.DownloadFileAsync(New Uri("https://updates.example/viruslist.dat"), Application.StartupPath + "\viruslist.dat")
 
@@ -83,6 +86,7 @@ Public Class databaseupdate
 
     Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer2.Tick
 
+        Timer2.Stop()
         ProgressPanel1.Description = "Downloading Store Data!"
         Dim client2 As System.Net.WebClient = New System.Net.WebClient
         ' The Store folder under the startup path must already exist to receive the file.

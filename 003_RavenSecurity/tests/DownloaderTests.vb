@@ -14,11 +14,16 @@ Public Class DownloaderTests
         Return Nothing
     End Function
 
-    <Fact>
-    Public Sub DownloaderReplacesTheVirusListAndStoreDataThenStartsRavenAgain()
+    ' A long list and store data download for longer than a tick of the form's timers.
+    <Theory>
+    <InlineData(1)>
+    <InlineData(1000000)>
+    Public Sub DownloaderReplacesTheVirusListAndStoreDataThenStartsRavenAgain(lines As Integer)
+        Dim list = String.Concat(Enumerable.Repeat("44D88612FEA8A8F36DE82E1278ABB02F" & vbLf, lines))
+        Dim store = String.Concat(Enumerable.Repeat("served store data", lines))
         Dim data = ServerData()
-        File.WriteAllText(Path.Combine(data, "viruslist.dat"), "44D88612FEA8A8F36DE82E1278ABB02F" & vbLf)
-        File.WriteAllText(Path.Combine(data, "Data.raven"), "served store data")
+        File.WriteAllText(Path.Combine(data, "viruslist.dat"), list)
+        File.WriteAllText(Path.Combine(data, "Data.raven"), store)
         Dim out = Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "..", "..", "out"))
         Dim dir = Path.Combine(Path.GetTempPath(), "raven-downloader-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(dir, "Store"))
@@ -31,8 +36,8 @@ Public Class DownloaderTests
             File.WriteAllText(Path.Combine(dir, "Store", "data.raven"), "old data")
             Dim downloader = Process.Start(New ProcessStartInfo("mono", """Database Downloader.exe""") With {.WorkingDirectory = dir, .UseShellExecute = False})
             Assert.True(downloader.WaitForExit(60000))
-            Assert.Equal("44D88612FEA8A8F36DE82E1278ABB02F" & vbLf, File.ReadAllText(Path.Combine(dir, "viruslist.dat")))
-            Assert.Equal("served store data", File.ReadAllText(Path.Combine(dir, "Store", "data.raven")))
+            Assert.Equal(list, File.ReadAllText(Path.Combine(dir, "viruslist.dat")))
+            Assert.Equal(store, File.ReadAllText(Path.Combine(dir, "Store", "data.raven")))
             Assert.True(WaitFor(Function()
                                     raven = RavenIn(dir)
                                     Return raven IsNot Nothing
