@@ -38,8 +38,10 @@ Public Class databaseupdate
     Private Sub client1_DownloadCompleted(ByVal sender As Object, _
                               ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         ' This also fires on failure or cancellation, so the store data download starts whatever
-        ' the outcome.
+        ' the outcome; the old list is replaced only by a whole download.
         CType(sender, System.Net.WebClient).Dispose()
+        If e.Error Is Nothing Then IO.File.Copy(Application.StartupPath + "\viruslist.dat.new", Application.StartupPath + "\viruslist.dat", True)
+        If IO.File.Exists(Application.StartupPath + "\viruslist.dat.new") Then IO.File.Delete(Application.StartupPath + "\viruslist.dat.new")
         Timer1.Stop()
         Timer2.Start()
     End Sub
@@ -62,6 +64,8 @@ Public Class databaseupdate
     Private Sub client2_DownloadCompleted(ByVal sender As Object, _
                               ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         CType(sender, System.Net.WebClient).Dispose()
+        If e.Error Is Nothing Then IO.File.Copy(Application.StartupPath + "\Store\data.raven.new", Application.StartupPath + "\Store\data.raven", True)
+        If IO.File.Exists(Application.StartupPath + "\Store\data.raven.new") Then IO.File.Delete(Application.StartupPath + "\Store\data.raven.new")
         Timer2.Stop()
         If GenesisProgressBar1.Value = 100 Then
             Me.Close()
@@ -75,7 +79,7 @@ Public Class databaseupdate
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
         Timer1.Stop()
         Dim client1 As System.Net.WebClient = New System.Net.WebClient
-        client1.DownloadFileAsync(New Uri("https://updates.example/viruslist.dat"), Application.StartupPath + "\viruslist.dat")
+        client1.DownloadFileAsync(New Uri("https://updates.example/viruslist.dat"), Application.StartupPath + "\viruslist.dat.new")
 
         ' Events are posted to the UI thread, so handlers added just after the download starts
         ' still receive every callback.
@@ -90,7 +94,7 @@ Public Class databaseupdate
         ProgressPanel1.Description = "Downloading Store Data!"
         Dim client2 As System.Net.WebClient = New System.Net.WebClient
         ' The Store folder under the startup path must already exist to receive the file.
-        client2.DownloadFileAsync(New Uri("https://updates.example/Data.raven"), Application.StartupPath + "\Store\data.raven")
+        client2.DownloadFileAsync(New Uri("https://updates.example/Data.raven"), Application.StartupPath + "\Store\data.raven.new")
 
         AddHandler client2.DownloadProgressChanged, New Net.DownloadProgressChangedEventHandler(AddressOf client2_ProgressChanged)
         AddHandler client2.DownloadFileCompleted, New ComponentModel.AsyncCompletedEventHandler(AddressOf client2_DownloadCompleted)

@@ -14,16 +14,19 @@ Public Class DownloaderTests
         Return Nothing
     End Function
 
-    ' A long list and store data download for longer than a tick of the form's timers.
+    ' A long list and store data download for longer than a tick of the form's timers; what the
+    ' server doesn't have leaves the old files.
     <Theory>
-    <InlineData(1)>
-    <InlineData(1000000)>
-    Public Sub DownloaderReplacesTheVirusListAndStoreDataThenStartsRavenAgain(lines As Integer)
+    <InlineData(1, True)>
+    <InlineData(1000000, True)>
+    <InlineData(1, False)>
+    Public Sub DownloaderReplacesTheVirusListAndStoreDataAsServedThenStartsRavenAgain(lines As Integer, served As Boolean)
         Dim list = String.Concat(Enumerable.Repeat("44D88612FEA8A8F36DE82E1278ABB02F" & vbLf, lines))
         Dim store = String.Concat(Enumerable.Repeat("served store data", lines))
         Dim data = ServerData()
         File.WriteAllText(Path.Combine(data, "viruslist.dat"), list)
         File.WriteAllText(Path.Combine(data, "Data.raven"), store)
+        If Not served Then File.Delete(Path.Combine(data, "viruslist.dat")) : File.Delete(Path.Combine(data, "Data.raven"))
         Dim out = Path.GetFullPath(Path.Combine(Folder, "..", "..", "..", "..", "..", "out"))
         Dim dir = Path.Combine(Path.GetTempPath(), "raven-downloader-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Path.Combine(dir, "Store"))
@@ -36,8 +39,8 @@ Public Class DownloaderTests
             File.WriteAllText(Path.Combine(dir, "Store", "data.raven"), "old data")
             Dim downloader = Process.Start(New ProcessStartInfo("mono", """Database Downloader.exe""") With {.WorkingDirectory = dir, .UseShellExecute = False})
             Assert.True(downloader.WaitForExit(60000))
-            Assert.Equal(list, File.ReadAllText(Path.Combine(dir, "viruslist.dat")))
-            Assert.Equal(store, File.ReadAllText(Path.Combine(dir, "Store", "data.raven")))
+            Assert.Equal(If(served, list, "old list"), File.ReadAllText(Path.Combine(dir, "viruslist.dat")))
+            Assert.Equal(If(served, store, "old data"), File.ReadAllText(Path.Combine(dir, "Store", "data.raven")))
             Assert.True(WaitFor(Function()
                                     raven = RavenIn(dir)
                                     Return raven IsNot Nothing
