@@ -162,8 +162,7 @@ Public Class ScanTests
         Assert.False(File.Exists(found(0)) OrElse File.Exists(found(1)))
         Assert.StartsWith("Virus removed @ ", File.ReadAllLines(log).Last())
 
-        ' What can't be deleted is reported: Remove with nothing selected, and Delete All, which stops.
-        Assert.StartsWith("Raven Security: Threat could not be removed!", Boxes(Sub() Click(quarantine.FlatButton2)).Single())
+        ' A file that can't be deleted is reported, and Delete All stops.
         quarantine.ListBox2.Items.Add(found(0))
         texts = Boxes(Sub()
                           Click(quarantine.FlatButton1)

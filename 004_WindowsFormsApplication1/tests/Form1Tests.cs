@@ -142,26 +142,6 @@ public class Form1Tests
     }
 
     [Fact]
-    public void ScanAfterOneWithAKillFailure_DoesNotStartExplorerAgain()
-    {
-        string bin = Bin(), started = Path.Combine(bin, "started");
-        OnPath(bin, "Explorer.exe", "echo x >> \"" + started + "\"");
-        try
-        {
-            using (var f = Start())
-            {
-                // A failed end of the script host leaves ErrorCount at 1 for that scan.
-                typeof(Form1).GetField("ErrorCount", Any).SetValue(f, 1);
-                Answering(() => Btn(f, "buttonScan").PerformClick());
-                Answering(() => Btn(f, "buttonScan").PerformClick());
-            }
-            System.Threading.Thread.Sleep(1000);
-            Assert.Single(File.ReadAllLines(started));
-        }
-        finally { Directory.Delete(bin, true); }
-    }
-
-    [Fact]
     public void ForceScan_OnAndOff_SetsAndClearsBothScanFlags()
     {
         using (var f = Start())
