@@ -195,6 +195,9 @@ public class Form1Tests
                 Answering(() => Btn(f, "ButtonSave").PerformClick(), d =>
                 {
                     var dialog = Get<object>(d, "owner");
+                    // In the file's own folder: Mono opens the folder it last used, if that still exists.
+                    var view = Get<object>(dialog, "mwfFileView");
+                    view.GetType().GetMethod("ChangeDirectory", new[] { typeof(object), typeof(string) }).Invoke(view, new object[] { null, Path.GetDirectoryName(file) });
                     Get<ComboBox>(dialog, "fileNameComboBox").Text = file;
                     // Clicked after this tick returns: the overwrite question opens from the click.
                     d.BeginInvoke(new Action(Get<Button>(dialog, "openSaveButton").PerformClick));
