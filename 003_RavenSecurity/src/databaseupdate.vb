@@ -41,7 +41,7 @@ Public Class databaseupdate
         ' the outcome; the old list is replaced only by a whole download.
         CType(sender, System.Net.WebClient).Dispose()
         If e.Error Is Nothing Then IO.File.Copy(Application.StartupPath + "\viruslist.dat.new", Application.StartupPath + "\viruslist.dat", True)
-        If IO.File.Exists(Application.StartupPath + "\viruslist.dat.new") Then IO.File.Delete(Application.StartupPath + "\viruslist.dat.new")
+        IO.File.Delete(Application.StartupPath + "\viruslist.dat.new")
         Timer1.Stop()
         Timer2.Start()
     End Sub
@@ -65,7 +65,7 @@ Public Class databaseupdate
                               ByVal e As System.ComponentModel.AsyncCompletedEventArgs)
         CType(sender, System.Net.WebClient).Dispose()
         If e.Error Is Nothing Then IO.File.Copy(Application.StartupPath + "\Store\data.raven.new", Application.StartupPath + "\Store\data.raven", True)
-        If IO.File.Exists(Application.StartupPath + "\Store\data.raven.new") Then IO.File.Delete(Application.StartupPath + "\Store\data.raven.new")
+        IO.File.Delete(Application.StartupPath + "\Store\data.raven.new")
         Timer2.Stop()
         If GenesisProgressBar1.Value = 100 Then
             Me.Close()
