@@ -55,20 +55,16 @@ public class Form1Tests
         return seen;
     }
 
-    // A fresh folder, first on PATH, for the Windows programs that a scan starts: each is a shell
-    // script of the same name.
-    static string Bin()
+    // A fresh folder, first on PATH, holding an empty shell script named as the Windows program
+    // that a scan starts.
+    static string Bin(string program)
     {
         string bin = Path.Combine(Path.GetTempPath(), "susb-bin-" + Guid.NewGuid().ToString("N"));
         Directory.CreateDirectory(bin);
         Environment.SetEnvironmentVariable("PATH", bin + ":" + Environment.GetEnvironmentVariable("PATH"));
+        File.WriteAllText(Path.Combine(bin, program), "#!/bin/sh\n");
+        Process.Start("chmod", "+x \"" + Path.Combine(bin, program) + "\"").WaitForExit();
         return bin;
-    }
-
-    static void OnPath(string bin, string name, string script)
-    {
-        File.WriteAllText(Path.Combine(bin, name), "#!/bin/sh\n" + script + "\n");
-        Process.Start("chmod", "+x \"" + Path.Combine(bin, name) + "\"").WaitForExit();
     }
 
     static ListView Drives(Form1 f) => Get<ListView>(f, "ListView1");
@@ -118,8 +114,7 @@ public class Form1Tests
         var run = Registry.CurrentUser.CreateSubKey(Win + "Run");
         Registry.LocalMachine.CreateSubKey(Win + "Run").Close();
         Registry.LocalMachine.CreateSubKey(@"Software\Microsoft\Windows NT\CurrentVersion\Winlogon").Close();
-        string bin = Bin(), editor = Path.Combine(bin, "editor.exe");
-        OnPath(bin, "cmd.exe", "");
+        string bin = Bin("cmd.exe"), editor = Path.Combine(bin, "editor.exe");
         File.Copy("/bin/sleep", editor);
         var p = Process.Start(new ProcessStartInfo(editor, "60") { UseShellExecute = false });
         run.SetValue("editor.exe", editor);
