@@ -13,7 +13,7 @@ namespace WindowsFormsApplication1
 {
     public partial class Form1 : Form
     {
-        private const int BTN_SHIELD = 0x160c;
+        private const int BCM_SETSHIELD = 0x160c;
         private int ErrorCount;
         private List<string> ListOfVirusToScanFor;
         private List<string> ErrorList;
@@ -47,7 +47,7 @@ namespace WindowsFormsApplication1
             // BCM_SETSHIELD (0x160C) with a nonzero lParam draws the UAC shield on the button. It
             // only shows for buttons with FlatStyle.System, which the designer sets on
             // ButtonScanAs.
-            SendMessage(btn.Handle, BTN_SHIELD, 0, 0xFFFFFFFF);
+            SendMessage(btn.Handle, BCM_SETSHIELD, 0, 0xFFFFFFFF);
         }
         //-----------------------------------------------------------------
         private void Form1_Load(object sender, EventArgs e)
@@ -74,8 +74,8 @@ namespace WindowsFormsApplication1
 
             //check if current user is Admin
             WindowsIdentity identity = WindowsIdentity.GetCurrent();
-            WindowsPrincipal pricipal = new WindowsPrincipal(identity);
-            if (pricipal.IsInRole(WindowsBuiltInRole.Administrator))//user is Admin
+            WindowsPrincipal principal = new WindowsPrincipal(identity);
+            if (principal.IsInRole(WindowsBuiltInRole.Administrator))//user is Admin
             {
                 ButtonScanAs.Visible = false;
                 // Moves the buttons into the gap left by the hidden ButtonScanAs.
@@ -284,10 +284,10 @@ namespace WindowsFormsApplication1
                 }
 
                 WindowsIdentity identity = WindowsIdentity.GetCurrent();
-                WindowsPrincipal pricipal = new WindowsPrincipal(identity);
+                WindowsPrincipal principal = new WindowsPrincipal(identity);
                 // Machine-wide Run keys, Winlogon and the system folders need administrator
                 // rights. The non-admin path below touches only current-user keys.
-                if (pricipal.IsInRole(WindowsBuiltInRole.Administrator))//admin
+                if (principal.IsInRole(WindowsBuiltInRole.Administrator))//admin
                 {
                     var whereToScan = new List<string>(new string[] { Environment.SystemDirectory, Environment.GetEnvironmentVariable("WINDIR"),
                     Environment.GetEnvironmentVariable("APPDATA"), Environment.GetEnvironmentVariable("TEMP"),
@@ -635,22 +635,22 @@ namespace WindowsFormsApplication1
                 reg.Close();
 
                 WindowsIdentity identity = WindowsIdentity.GetCurrent();
-                WindowsPrincipal pricipal = new WindowsPrincipal(identity);
+                WindowsPrincipal principal = new WindowsPrincipal(identity);
                 // The machine-wide Run key is writable only by an administrator, so this pass is
                 // skipped otherwise.
-                if (pricipal.IsInRole(WindowsBuiltInRole.Administrator))
+                if (principal.IsInRole(WindowsBuiltInRole.Administrator))
                 {
-                    var muchine = Registry.LocalMachine.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run", true);
-                    foreach (string muRegname in muchine.GetValueNames())
+                    var machine = Registry.LocalMachine.OpenSubKey("Software\\Microsoft\\Windows\\CurrentVersion\\Run", true);
+                    foreach (string machineRegname in machine.GetValueNames())
                     {
-                        string value = muchine.GetValue(muRegname).ToString();
+                        string value = machine.GetValue(machineRegname).ToString();
                         foreach (string temp in VbList.ToArray())
                         {
                             if (value.Contains(temp.TrimStart('*')))
                             {
                                 try
                                 {
-                                    muchine.DeleteValue(muRegname);
+                                    machine.DeleteValue(machineRegname);
                                 }
                                 catch (Exception ex)
                                 {
@@ -659,7 +659,7 @@ namespace WindowsFormsApplication1
                             }
                         }
                     }
-                    muchine.Close();
+                    machine.Close();
                 }
             }
 
