@@ -233,12 +233,10 @@ namespace WindowsFormsApplication1
 
                     foreach (ListViewItem item in ListView1.CheckedItems)
                     {
-                        string path = item.Text;
                         // Item text is the drive root followed by the volume label, so the first
                         // three characters give the root. For example, "E:\MYUSB" gives "E:\".
-                        string rootPath = path.Substring(0, 3);
-                        bool driveReady = new DriveInfo(rootPath).IsReady;
-                        if (driveReady)
+                        string rootPath = item.Text.Substring(0, 3);
+                        if (new DriveInfo(rootPath).IsReady)
                         {
                             // Only the top level of each checked drive is searched for script
                             // files.
