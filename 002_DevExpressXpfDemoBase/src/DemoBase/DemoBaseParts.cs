@@ -215,8 +215,8 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
         /// </summary>
         static void InitDemo(Assembly demoAssembly)
         {
-            Type starupType = DemoHelper.GetStartup(demoAssembly);
-            MethodInfo initDemoMethod = starupType.GetMethod("InitDemo", BindingFlags.Static | BindingFlags.Public);
+            Type startupType = DemoHelper.GetStartup(demoAssembly);
+            MethodInfo initDemoMethod = startupType.GetMethod("InitDemo", BindingFlags.Static | BindingFlags.Public);
             initDemoMethod.Invoke(null, new object[] { });
         }
 
@@ -344,7 +344,7 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
         /// LoadDemo switches hit testing off only once CanLeave agrees. A selection equal to the
         /// current demo, as set by OnDemoValuableInfoDemoDescriptionChanged, loads nothing.
         /// </summary>
-        static void OnDemoNavigatonControlSelectedValueChanged(object sender, EventArgs e)
+        static void OnDemoNavigatorControlSelectedValueChanged(object sender, EventArgs e)
         {
             Parts.DemoNavigatorControl.IsNavigatorVisible = false;
             if (Parts.DemoNavigatorControl.SelectedValue != Parts.DemoValuableInfo.DemoDescription)
@@ -371,7 +371,7 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
             LoadDemo(moduleUrl);
         }
 
-        static void OnDemoNavigatonControlIsNavigatorVisibleChanged(object sender, EventArgs e)
+        static void OnDemoNavigatorControlIsNavigatorVisibleChanged(object sender, EventArgs e)
         {
             Parts.DemoValuableInfo.IsPopupContentInvisible = Parts.DemoNavigatorControl.IsNavigatorVisible;
         }
@@ -505,8 +505,8 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
         static void CreateDemoNavigatorControl()
         {
             Parts.DemoNavigatorControl = new DemoNavigatorControl();
-            Parts.DemoNavigatorControl.SelectedValueChanged += OnDemoNavigatonControlSelectedValueChanged;
-            Parts.DemoNavigatorControl.IsNavigatorVisibleChanged += OnDemoNavigatonControlIsNavigatorVisibleChanged;
+            Parts.DemoNavigatorControl.SelectedValueChanged += OnDemoNavigatorControlSelectedValueChanged;
+            Parts.DemoNavigatorControl.IsNavigatorVisibleChanged += OnDemoNavigatorControlIsNavigatorVisibleChanged;
             Parts.DemoNavigatorControl.Loaded += OnDemoNavigatorControlLoaded;
             // Max size is the window size less 50 horizontally and 150 vertically; for an 800 by
             // 600 window that gives 750 by 450.

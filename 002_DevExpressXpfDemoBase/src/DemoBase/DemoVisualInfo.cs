@@ -54,8 +54,8 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
         /// ThemeSelected is tied to no property. It fires only when RaiseThemeSelected is called
         /// explicitly.
         /// </summary>
-        event EventHandler thememSelected;
-        public event EventHandler ThemeSelected { add { thememSelected += value; } remove { thememSelected -= value; } }
+        event EventHandler themeSelected;
+        public event EventHandler ThemeSelected { add { themeSelected += value; } remove { themeSelected -= value; } }
 
         event EventHandler navigatorBecomeVisible;
         public event EventHandler NavigatorBecomeVisible { add { navigatorBecomeVisible += value; } remove { navigatorBecomeVisible -= value; } }
@@ -66,7 +66,7 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
             set { SetValue(ShowOnlyRightPartOfTopProperty, value); }
         }
         public void RaiseThemeSelected() {
-            if (thememSelected != null) thememSelected(this, EventArgs.Empty);
+            if (themeSelected != null) themeSelected(this, EventArgs.Empty);
         }
 
         /// <summary>

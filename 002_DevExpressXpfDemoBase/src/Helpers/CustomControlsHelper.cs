@@ -29,13 +29,13 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         /// </summary>
         public static readonly DependencyProperty AllowHandleMouseProperty =
             DependencyProperty.RegisterAttached("AllowHandleMouse", typeof(bool), typeof(ClickElementHelper),
-            new PropertyMetadata(false, OnBackInveritancePropertyChanged));
+            new PropertyMetadata(false, OnBackInheritancePropertyChanged));
         public static readonly DependencyProperty AllowSomeOneHandleMouseProperty =
             DependencyProperty.RegisterAttached("AllowSomeOneHandleMouse", typeof(bool), typeof(ClickElementHelper),
             new PropertyMetadata(false));
         public static readonly DependencyProperty EventGroupProperty =
             DependencyProperty.RegisterAttached("EventGroup", typeof(string), typeof(ClickElementHelper),
-            new PropertyMetadata(null, OnBackInveritancePropertyChanged));
+            new PropertyMetadata(null, OnBackInheritancePropertyChanged));
         #region static
         /// <summary>
         /// The root handler is attached once, with handledEventsToo set to true, so clicks that
@@ -80,7 +80,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         /// Outside the visual tree the enclosing button cannot be found yet, so the copy waits for
         /// Loaded.
         /// </summary>
-        static void OnBackInveritancePropertyChanged(DependencyObject d, DependencyPropertyChangedEventArgs e) {
+        static void OnBackInheritancePropertyChanged(DependencyObject d, DependencyPropertyChangedEventArgs e) {
             var element = d as FrameworkElement;
             if(element != null) {
                 if(element.IsInVisualTree()) {

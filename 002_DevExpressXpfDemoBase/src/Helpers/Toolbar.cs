@@ -110,8 +110,8 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             if (this.IsInVisualTree()) {
                 // Width 800 with a 400-wide center leaves margins of 200; a 250-wide right panel
                 // then gives (250 - 200) * 2 = 100, and one of 200 or less gives 0.
-                double centerSideMagrin = (finalSize.Width - centerPanel.ActualWidth) / 2;
-                CenterItemsDisplacement = centerSideMagrin < rightPanel.ActualWidth ? Math.Max((rightPanel.ActualWidth - centerSideMagrin) * 2, 0) : 0;
+                double centerSideMargin = (finalSize.Width - centerPanel.ActualWidth) / 2;
+                CenterItemsDisplacement = centerSideMargin < rightPanel.ActualWidth ? Math.Max((rightPanel.ActualWidth - centerSideMargin) * 2, 0) : 0;
             }
             return finalSize;
         }

@@ -9,7 +9,7 @@ namespace DevExpress.Xpf.DemoBase.Layout {
 	/// crumbs appear stacked.
 	/// </summary>
 	public class TopLayoutControl : UniversalControl {
-		#region DepedencyProperties
+		#region DependencyProperties
 		public static readonly DependencyProperty OnlyRightPartProperty;
         public static readonly DependencyProperty BackgroundContentProperty;
 		public static readonly DependencyProperty RightPartContentProperty;
