@@ -57,10 +57,10 @@ namespace DevExpress.Xpf.DemoBase{
                 DemoCenterHomeLink = BrowserHelper.RootUrl + sys;
                 // Spaces become underscores, so platform "A B" and product "C D" give RootUrl +
                 // sys + "A_B/C_D".
-                string p = platform.Title.Replace(' ', '_');
-                string pr = ProductTitle.Replace(' ', '_');
-                DemoCenterPlatformLink = BrowserHelper.RootUrl + sys + p;
-                DemoCenterProductLink = BrowserHelper.RootUrl + sys + p + "/" + pr;
+                string platformPath = platform.Title.Replace(' ', '_');
+                string productPath = ProductTitle.Replace(' ', '_');
+                DemoCenterPlatformLink = BrowserHelper.RootUrl + sys + platformPath;
+                DemoCenterProductLink = BrowserHelper.RootUrl + sys + platformPath + "/" + productPath;
             }
             groups = demoDataLoader.Groups;
             demos = demoDataLoader.Modules;
@@ -120,15 +120,15 @@ namespace DevExpress.Xpf.DemoBase{
         /// </summary>
         void LoadDemoList() {
             List<DemoDescription> demoDescriptionList = new List<DemoDescription>();
-            List<object> list = new List<object>();
+            List<object> groupsAndDemos = new List<object>();
             foreach(GroupDescription group in groups) {
-                list.Add(group);
-                List<DemoDescription> list2 = demos[group];
-                demoDescriptionList.AddRange(list2);
-                list.AddRange(list2);
+                groupsAndDemos.Add(group);
+                List<DemoDescription> groupDemos = demos[group];
+                demoDescriptionList.AddRange(groupDemos);
+                groupsAndDemos.AddRange(groupDemos);
             }
             DemoDescriptions = demoDescriptionList;
-            GroupsAndDemos = list;
+            GroupsAndDemos = groupsAndDemos;
         }
         public override object CreateDemoModule(DemoDescription demoDescription) {
             // ModuleType must derive from DemoModule and have a public parameterless constructor,

@@ -64,8 +64,8 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
                 // The title is resolved only after data loads, because OnDataLoaded runs this
                 // action once DemoStaticInfo exists; running it earlier would hit a null
                 // DemoStaticInfo.
-                var moduleUrl = UrlToTitle(Parts.DemoStartup.Bookmark);
-                nextDemoDescription = Parts.DemoStaticInfo.GetDemoDescriptionByTitle(moduleUrl, nextDemoDescription);
+                var demoTitle = UrlToTitle(Parts.DemoStartup.Bookmark);
+                nextDemoDescription = Parts.DemoStaticInfo.GetDemoDescriptionByTitle(demoTitle, nextDemoDescription);
             };
             return Run(currentStartup, demoAssembly, setDemoIndexAction);
         }
@@ -367,8 +367,8 @@ namespace DevExpress.Xpf.DemoBase.DemoBase
 
         static void OnStartupBookmarkChanged(object sender, DependencyPropertyChangedEventArgs e)
         {
-            string moduleUrl = UrlToTitle(Parts.DemoStartup.Bookmark);
-            LoadDemo(moduleUrl);
+            string demoTitle = UrlToTitle(Parts.DemoStartup.Bookmark);
+            LoadDemo(demoTitle);
         }
 
         static void OnDemoNavigatorControlIsNavigatorVisibleChanged(object sender, EventArgs e)

@@ -26,8 +26,8 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             text = text.Replace("\r", "");
             CodeLexem lexem = new CodeLexem(text);
             List<CodeLexem> codeLexems = lexem.Parse(CodeLanguage);
-            foreach(CodeLexem i in codeLexems) {
-                collection.Add(i.ToInline());
+            foreach(CodeLexem codeLexem in codeLexems) {
+                collection.Add(codeLexem.ToInline());
             }
         }
     }

@@ -20,18 +20,18 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
 	public abstract class CustomPanelItemsControlBase<TItem> : CustomPanelItemsControlBaseCore where TItem : UIElement {
 		static readonly DependencyProperty ItemsAttachedBehaviorProperty;
 		static CustomPanelItemsControlBase() {
-			var typeofThis = typeof(CustomPanelItemsControlBase<TItem>);
-			ItemsAttachedBehaviorProperty = DependencyProperty.Register("ItemsAttachedBehavior", typeof(Object), typeofThis,
+			var ownerType = typeof(CustomPanelItemsControlBase<TItem>);
+			ItemsAttachedBehaviorProperty = DependencyProperty.Register("ItemsAttachedBehavior", typeof(Object), ownerType,
 				new PropertyMetadata(null));
 			// The template and the selector both go to the same template-changed handler, which is
 			// given the private ItemsAttachedBehaviorProperty.
-			ItemTemplateProperty = DependencyProperty.Register("ItemTemplate", typeof(DataTemplate), typeofThis,
+			ItemTemplateProperty = DependencyProperty.Register("ItemTemplate", typeof(DataTemplate), ownerType,
 				new PropertyMetadata(null, (d, e) => ItemsAttachedBehaviorCore<CustomPanelItemsControlBase<TItem>, TItem>.OnItemsGeneratorTemplatePropertyChanged(d, e, ItemsAttachedBehaviorProperty)));
-			ItemTemplateSelectorProperty = DependencyProperty.Register("ItemTemplateSelector", typeof(DataTemplateSelector), typeofThis,
+			ItemTemplateSelectorProperty = DependencyProperty.Register("ItemTemplateSelector", typeof(DataTemplateSelector), ownerType,
 				new PropertyMetadata(null, (d, e) => ItemsAttachedBehaviorCore<CustomPanelItemsControlBase<TItem>, TItem>.OnItemsGeneratorTemplatePropertyChanged(d, e, ItemsAttachedBehaviorProperty)));
 			// A new source is handed to the behavior together with this control's Items and a
 			// factory that calls CreateItem.
-			ItemsSourceProperty = DependencyProperty.Register("ItemsSource", typeof(IEnumerable), typeofThis,
+			ItemsSourceProperty = DependencyProperty.Register("ItemsSource", typeof(IEnumerable), ownerType,
 				new PropertyMetadata(null, (d, e) => ItemsAttachedBehaviorCore<CustomPanelItemsControlBase<TItem>, TItem>.OnItemsSourcePropertyChanged(d, e, ItemsAttachedBehaviorProperty, ItemTemplateProperty, ItemTemplateSelectorProperty, null,
 					c => c.Items, c => c.CreateItem(), null, null)));
 		}

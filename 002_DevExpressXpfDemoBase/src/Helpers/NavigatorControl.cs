@@ -68,8 +68,8 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
 		/// only the first container is toggled by selection changes.
 		/// </summary>
 		protected NavigatorItemControl GetItemByContent(object content) {
-			foreach(NavigatorItemControlBase include in Items) {
-				NavigatorItemControl navigatorItemControl = include as NavigatorItemControl;
+			foreach(NavigatorItemControlBase item in Items) {
+				NavigatorItemControl navigatorItemControl = item as NavigatorItemControl;
 				if(navigatorItemControl != null && Equals(navigatorItemControl.DataContext, content)) {
 					return navigatorItemControl;
 				}

@@ -79,16 +79,16 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
 						// Uses forward slashes so a single LastIndexOf finds the folder, which
 						// becomes the working directory.
 						fullPath = fullPath.Replace('\\', '/');
-						int n = fullPath.LastIndexOf("/");
-						if(n >= 0)
-							appDir = fullPath.Remove(n);
+						int slashIndex = fullPath.LastIndexOf("/");
+						if(slashIndex >= 0)
+							appDir = fullPath.Remove(slashIndex);
 					}					
 					ProcessStartInfo info = new ProcessStartInfo(fullPath);
 					info.WorkingDirectory = appDir != null ? appDir : AppDomain.CurrentDomain.BaseDirectory;
 					bool needSetCommandLineArguments = false;
-					foreach(string s in filesWithCommandLineArguments) {
+					foreach(string demoFile in filesWithCommandLineArguments) {
 						// Counts a match at any position after the first character of the path.
-						if(fullPath.IndexOf(s) > 0) {
+						if(fullPath.IndexOf(demoFile) > 0) {
 							needSetCommandLineArguments = true;
 							break;
 						}

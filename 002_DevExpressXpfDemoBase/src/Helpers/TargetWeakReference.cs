@@ -32,11 +32,11 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             if (targetRef == null) return false;
             if (object.ReferenceEquals(this, targetRef)) return true;
             var target = Target;
-            var target1 = targetRef.Target;
+            var otherTarget = targetRef.Target;
             // A collected target makes the pair unequal, unless both sides are the same instance,
             // which is checked above.
-            if (target == null || target1 == null) return false;
-            return object.Equals(target, target1);
+            if (target == null || otherTarget == null) return false;
+            return object.Equals(target, otherTarget);
         }
         public static bool operator ==(TargetWeakReference ref1, TargetWeakReference ref2) {
             bool ref1IsNull = (object)ref1 == null;
@@ -45,9 +45,9 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             if (ref1IsNull || ref2IsNull) return false;
             if (object.ReferenceEquals(ref1, ref2)) return true;
             var target = ref1.Target;
-            var target1 = ref2.Target;
-            if (target == null || target1 == null) return false;
-            return object.Equals(target, target1);
+            var otherTarget = ref2.Target;
+            if (target == null || otherTarget == null) return false;
+            return object.Equals(target, otherTarget);
         }
         public static bool operator !=(TargetWeakReference ref1, TargetWeakReference ref2) {
             return !(ref1 == ref2);
