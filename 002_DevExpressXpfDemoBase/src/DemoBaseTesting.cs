@@ -211,7 +211,7 @@ namespace DevExpress.Xpf.DemoBase {
         }
         public void ResetFocus() {
             DemoBase.DemoBasePartsBase.Parts.DemoMainControl.Focus();
-            FocusManager.SetFocusedElement(Application.Current.MainWindow, (IInputElement)DemoBase.DemoBasePartsBase.Parts.DemoMainControl);
+            FocusManager.SetFocusedElement(Application.Current.MainWindow, DemoBase.DemoBasePartsBase.Parts.DemoMainControl);
         }
         public string IsModuleLoadNormal() {
             return string.Empty;

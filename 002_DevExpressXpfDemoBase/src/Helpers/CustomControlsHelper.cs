@@ -122,7 +122,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
                 }
             }
             if(e.NewValue == null)
-                destinationsList.Remove((DependencyObject)d);
+                destinationsList.Remove(d);
         }
         static void OnElementLoaded(object sender, RoutedEventArgs e) {
             if(!destinationsList.Contains(sender as DependencyObject)) {

@@ -18,7 +18,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
 			SelectedItemProperty = DependencyProperty.Register("SelectedItem", typeof(object), ownerType, new PropertyMetadata(null, (d, e) => { ((NavigatorControl)d).RaiseSelectedItemChanged(e); }));
 			GroupHeadProperty = DependencyProperty.Register("GroupHead", typeof(int), ownerType, new PropertyMetadata(0));
 			GroupTailProperty = DependencyProperty.Register("GroupTail", typeof(int), ownerType, new PropertyMetadata(0));
-			GroupSpaceProperty = DependencyProperty.Register("GroupSpace", typeof(double), ownerType, new PropertyMetadata((double)0));
+			GroupSpaceProperty = DependencyProperty.Register("GroupSpace", typeof(double), ownerType, new PropertyMetadata(0d));
 		}
 		public NavigatorControl() {
 			DefaultStyleKey = typeof(NavigatorControl);

@@ -28,7 +28,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         public static readonly DependencyProperty ItemsProperty = DependencyProperty.Register("Items", typeof(System.Collections.Generic.List<ToolbarItemBase>), typeof(Toolbar), new PropertyMetadata(null));
         public static readonly DependencyProperty LeftItemsProperty = DependencyProperty.Register("LeftItems", typeof(System.Collections.Generic.List<ToolbarItemBase>), typeof(Toolbar), new PropertyMetadata(null));
         public static readonly DependencyProperty RightItemsProperty = DependencyProperty.Register("RightItems", typeof(System.Collections.Generic.List<ToolbarItemBase>), typeof(Toolbar), new PropertyMetadata(null));
-        public static readonly DependencyProperty CenterItemsDisplacementProperty = DependencyProperty.Register("CenterItemsDisplacement", typeof(double), typeof(Toolbar), new PropertyMetadata((double)0));
+        public static readonly DependencyProperty CenterItemsDisplacementProperty = DependencyProperty.Register("CenterItemsDisplacement", typeof(double), typeof(Toolbar), new PropertyMetadata(0d));
         Grid selection;
         ToolbarRadioItem selectedRadioItem;
         double selectionWayLength;
@@ -187,7 +187,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         void UpdateLayoutForSelection() {
             if (selection == null || selectedRadioItem == null) return;
             // The template's transform may be shared or frozen; the clone can be changed freely.
-            selection.RenderTransform = (TranslateTransform)((TranslateTransform)selection.RenderTransform).Clone();
+            selection.RenderTransform = ((TranslateTransform)selection.RenderTransform).Clone();
             ((TranslateTransform)selection.RenderTransform).X -= CalculateSelectionWayLength();
         }
 

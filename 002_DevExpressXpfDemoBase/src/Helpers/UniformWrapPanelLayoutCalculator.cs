@@ -7,7 +7,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers
 {
     public class UniformWrapPanelLayoutCalculator : CustomPanelLayoutCalculator {
         public static readonly DependencyProperty GroupSpaceProperty = DependencyProperty.Register("GroupSpace",
-            typeof(double), typeof(UniformWrapPanelLayoutCalculator), new PropertyMetadata((double)0,
+            typeof(double), typeof(UniformWrapPanelLayoutCalculator), new PropertyMetadata(0d,
             (d,e)=>((UniformWrapPanelLayoutCalculator)d).RaiseGroupSpaceChanged(e)));
         public static readonly DependencyProperty GroupHeadProperty = DependencyProperty.Register("GroupHead",
             typeof(int), typeof(UniformWrapPanelLayoutCalculator), new PropertyMetadata(0,
@@ -16,10 +16,10 @@ namespace DevExpress.Xpf.DemoBase.Helpers
             typeof(int), typeof(UniformWrapPanelLayoutCalculator), new PropertyMetadata(0,
             (d,e)=>((UniformWrapPanelLayoutCalculator)d).RaiseGroupTailChanged(e)));
         public static readonly DependencyProperty FormWidthProperty = DependencyProperty.Register("FormWidth",
-            typeof(double), typeof(UniformWrapPanelLayoutCalculator), new PropertyMetadata((double)1,
+            typeof(double), typeof(UniformWrapPanelLayoutCalculator), new PropertyMetadata(1d,
             (d,e)=>((UniformWrapPanelLayoutCalculator)d).RaiseFormWidthChanged(e)));
         public static readonly DependencyProperty FormHeightProperty = DependencyProperty.Register("FormHeight",
-            typeof(double), typeof(UniformWrapPanelLayoutCalculator), new PropertyMetadata((double)1,
+            typeof(double), typeof(UniformWrapPanelLayoutCalculator), new PropertyMetadata(1d,
             (d,e)=>((UniformWrapPanelLayoutCalculator)d).RaiseFormHeightChanged(e)));
 
         class Block {

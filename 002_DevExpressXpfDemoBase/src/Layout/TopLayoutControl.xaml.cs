@@ -57,11 +57,11 @@ namespace DevExpress.Xpf.DemoBase.Layout {
 		}
 
 		public object BackgroundContent {
-			get { return (object)this.GetValue(BackgroundContentProperty); }
+			get { return this.GetValue(BackgroundContentProperty); }
 			set { this.SetValue(BackgroundContentProperty, value); }
 		}
 		public object RightPartContent {
-			get { return (object)this.GetValue(RightPartContentProperty); }
+			get { return this.GetValue(RightPartContentProperty); }
 			set { this.SetValue(RightPartContentProperty, value); }
 		}
 
