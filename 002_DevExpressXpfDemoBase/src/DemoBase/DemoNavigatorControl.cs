@@ -81,8 +81,7 @@ namespace DevExpress.Xpf.DemoBase.DemoBase {
             // A browser host gets no Popup, so the list stays inside the page. On the desktop,
             // StaysOpen false lets WPF close the popup on an outside click.
             if(!BrowserInteropHelper.IsBrowserHosted) {
-                Popup p = new Popup() { StaysOpen = false };
-                popupControl.Popup = p;
+                popupControl.Popup = new Popup() { StaysOpen = false };
             }
         }
         /// <summary>

@@ -37,8 +37,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         protected static void LoadDataCore(DataSet ds, OleDbDataAdapter adapter, OleDbConnection connection, string tableName, string select) {
             // Every load replaces the adapter's SelectCommand, so a shared adapter keeps the
             // command of the last load.
-            OleDbCommand sC = new OleDbCommand(select, connection);
-            adapter.SelectCommand = sC;
+            adapter.SelectCommand = new OleDbCommand(select, connection);
             // Fill adds rows to an existing table of that name instead of replacing it.
             adapter.Fill(ds, tableName);
         }

@@ -47,8 +47,8 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
 #endif
                 return LoadDataFromXml(DataAssembly, DevExpress.Utils.AssemblyHelper.CombineUri(DemoHelper.DataPath, XmlName));
             }
-            string mdbFileName = string.Empty;
-            if(string.IsNullOrEmpty(mdbFileName = DemoHelper.FindFile(DBName, DemoHelper.DataPath))) {
+            string mdbFileName = DemoHelper.FindFile(DBName, DemoHelper.DataPath);
+            if(string.IsNullOrEmpty(mdbFileName)) {
                 return LoadDataFromXml(DataAssembly, AssemblyHelper.CombineUri(DemoHelper.DataPath, XmlName));
             } else {
                 return LoadDataFromMDB(mdbFileName, loadDataAction);
