@@ -18,7 +18,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
 			SelectedItemProperty = DependencyProperty.Register("SelectedItem", typeof(object), ownerType, new PropertyMetadata(null, (d, e) => { ((NavigatorControl)d).RaiseSelectedItemChanged(e); }));
 			GroupHeadProperty = DependencyProperty.Register("GroupHead", typeof(int), ownerType, new PropertyMetadata(0));
 			GroupTailProperty = DependencyProperty.Register("GroupTail", typeof(int), ownerType, new PropertyMetadata(0));
-			GroupSpaceProperty = DependencyProperty.Register("GroupSpace", typeof(double), ownerType, new PropertyMetadata((double)0));
+			GroupSpaceProperty = DependencyProperty.Register("GroupSpace", typeof(double), ownerType, new PropertyMetadata(0d));
 		}
 		public NavigatorControl() {
 			DefaultStyleKey = typeof(NavigatorControl);
@@ -68,8 +68,8 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
 		/// only the first container is toggled by selection changes.
 		/// </summary>
 		protected NavigatorItemControl GetItemByContent(object content) {
-			foreach(NavigatorItemControlBase include in Items) {
-				NavigatorItemControl navigatorItemControl = include as NavigatorItemControl;
+			foreach(NavigatorItemControlBase item in Items) {
+				NavigatorItemControl navigatorItemControl = item as NavigatorItemControl;
 				if(navigatorItemControl != null && Equals(navigatorItemControl.DataContext, content)) {
 					return navigatorItemControl;
 				}

@@ -28,7 +28,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         public static readonly DependencyProperty ItemsProperty = DependencyProperty.Register("Items", typeof(System.Collections.Generic.List<ToolbarItemBase>), typeof(Toolbar), new PropertyMetadata(null));
         public static readonly DependencyProperty LeftItemsProperty = DependencyProperty.Register("LeftItems", typeof(System.Collections.Generic.List<ToolbarItemBase>), typeof(Toolbar), new PropertyMetadata(null));
         public static readonly DependencyProperty RightItemsProperty = DependencyProperty.Register("RightItems", typeof(System.Collections.Generic.List<ToolbarItemBase>), typeof(Toolbar), new PropertyMetadata(null));
-        public static readonly DependencyProperty CenterItemsDisplacementProperty = DependencyProperty.Register("CenterItemsDisplacement", typeof(double), typeof(Toolbar), new PropertyMetadata((double)0));
+        public static readonly DependencyProperty CenterItemsDisplacementProperty = DependencyProperty.Register("CenterItemsDisplacement", typeof(double), typeof(Toolbar), new PropertyMetadata(0d));
         Grid selection;
         ToolbarRadioItem selectedRadioItem;
         double selectionWayLength;
@@ -110,8 +110,8 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
             if (this.IsInVisualTree()) {
                 // Width 800 with a 400-wide center leaves margins of 200; a 250-wide right panel
                 // then gives (250 - 200) * 2 = 100, and one of 200 or less gives 0.
-                double centerSideMagrin = (finalSize.Width - centerPanel.ActualWidth) / 2;
-                CenterItemsDisplacement = centerSideMagrin < rightPanel.ActualWidth ? Math.Max((rightPanel.ActualWidth - centerSideMagrin) * 2, 0) : 0;
+                double centerSideMargin = (finalSize.Width - centerPanel.ActualWidth) / 2;
+                CenterItemsDisplacement = centerSideMargin < rightPanel.ActualWidth ? Math.Max((rightPanel.ActualWidth - centerSideMargin) * 2, 0) : 0;
             }
             return finalSize;
         }
@@ -187,7 +187,7 @@ namespace DevExpress.Xpf.DemoBase.Helpers {
         void UpdateLayoutForSelection() {
             if (selection == null || selectedRadioItem == null) return;
             // The template's transform may be shared or frozen; the clone can be changed freely.
-            selection.RenderTransform = (TranslateTransform)((TranslateTransform)selection.RenderTransform).Clone();
+            selection.RenderTransform = ((TranslateTransform)selection.RenderTransform).Clone();
             ((TranslateTransform)selection.RenderTransform).X -= CalculateSelectionWayLength();
         }
 
