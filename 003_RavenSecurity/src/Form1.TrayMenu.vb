@@ -8,7 +8,6 @@ Imports System.Media
 Imports System.Net
 Imports System.Net.Sockets
 Imports Microsoft.Win32
-Imports DevExpress.XtraBars.Docking
 Imports DevExpress.XtraBars
 Imports DevExpress.Skins
 Imports DevExpress.LookAndFeel
