@@ -388,7 +388,6 @@ Partial Public Class Form1
     End Sub
 
     Private Sub bw_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs)
-        Dim worker As BackgroundWorker = CType(sender, BackgroundWorker)
         For i = 1 To 10
             If bw.CancellationPending Then
                 e.Cancel = True

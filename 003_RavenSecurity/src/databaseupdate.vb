@@ -22,10 +22,6 @@ Public Class databaseupdate
     Private Sub client1_ProgressChanged(ByVal sender As Object, _
                           ByVal e As System.Net.DownloadProgressChangedEventArgs)
 
-        Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString)
-        Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString)
-        Dim VRPercentage As Double = bytesIn / totalBytes * 100
-
         ' ProgressPercentage runs from 0 to 100; for example, 512 of 2048 bytes gives 25.
         GenesisProgressBar1.Value = e.ProgressPercentage
         If GenesisProgressBar1.Value = Int32.MaxValue Then
@@ -51,9 +47,6 @@ Public Class databaseupdate
     Private Sub client2_ProgressChanged(ByVal sender As Object, _
                           ByVal e As System.Net.DownloadProgressChangedEventArgs)
 
-        Dim bytesIn As Double = Double.Parse(e.BytesReceived.ToString)
-        Dim totalBytes As Double = Double.Parse(e.TotalBytesToReceive.ToString)
-        Dim VRPercentage As Double = bytesIn / totalBytes * 100
         GenesisProgressBar1.Value = e.ProgressPercentage
         If GenesisProgressBar1.Value = Int32.MaxValue Then
             Timer1.Stop()
