@@ -33,18 +33,18 @@ Partial Public Class Form1
             ' tab switch below happen only after the last one returns.
             scanSubfolders(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData, ListBox1)
             scanSubfolders(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, ListBox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.ProgramFiles, Listbox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Programs, Listbox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.MyDocuments, Listbox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.MyMusic, Listbox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Temp, Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\manifeststore", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\MUI", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\Microsoft", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\Macromed", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\LogFiles", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\Drivers", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\config", Listbox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.ProgramFiles, ListBox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Programs, ListBox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.MyDocuments, ListBox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.MyMusic, ListBox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Temp, ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\manifeststore", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\MUI", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\Microsoft", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\Macromed", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\LogFiles", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\Drivers", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\config", ListBox1)
             ' The system directory root is scanned last, after its listed subfolders.
             scanSubfolders(Environment.SystemDirectory, ListBox1)
 
@@ -549,11 +549,11 @@ Partial Public Class Form1
             ' When the version file is missing, the button does nothing and shows no message.
             If IO.File.Exists(dirfile) Then
 
-                Using dosage As StreamReader = New StreamReader(dirfile)
+                Using versionReader As StreamReader = New StreamReader(dirfile)
 
-                    Dim from0to9 As String = dosage.ReadToEnd()
+                    Dim localVersion As String = versionReader.ReadToEnd()
 
-                    dosage.Close()
+                    versionReader.Close()
 
                     Try
                         Dim Version, v As String
@@ -563,7 +563,7 @@ Partial Public Class Form1
                         v = sr.ReadToEnd
                         sr.Close()
 
-                        Version = from0to9
+                        Version = localVersion
 
 
                         ' The versions are compared part by part as numbers ("9" before "10").
