@@ -385,7 +385,6 @@ Partial Public Class Form1
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
             sr.Close()
-            Dim versionNumber As String = Application.ProductVersion
             Dim link As Uri = Nothing
             ' The server text is trimmed to drop trailing whitespace and newlines. Only an
             ' absolute http or https URI is opened. Anything else, or any network error, is
@@ -406,7 +405,6 @@ Partial Public Class Form1
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
             sr.Close()
-            Dim versionNumber As String = Application.ProductVersion
             Dim link As Uri = Nothing
             If Uri.TryCreate(v.ToString.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
                 Process.Start(link.AbsoluteUri)
@@ -424,7 +422,6 @@ Partial Public Class Form1
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
             sr.Close()
-            Dim versionNumber As String = Application.ProductVersion
             ' The offer text is shown exactly as the server returns it.
             offertextbox.Text = v.ToString
         Catch ex As Exception
