@@ -15,122 +15,106 @@ Partial Public Class Form1
 
     Private Sub newsrefresh()
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/News1_Text.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            TextBox1.Text = onlineVersion.ToString
+            TextBox1.Text = serverText
         Catch ex As Exception
         End Try
 
         'News Text 1
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/News1_Button.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            FlatButton2.Text = onlineVersion.ToString
+            FlatButton2.Text = serverText
         Catch ex As Exception
         End Try
 
         'News Button 1
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/News1_Video.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            AxShockwaveFlash1.Movie = onlineVersion.ToString
+            AxShockwaveFlash1.Movie = serverText
         Catch ex As Exception
         End Try
 
         'News Flash 1
         'News Text 2
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/News2_Text.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            TextBox2.Text = onlineVersion.ToString
+            TextBox2.Text = serverText
         Catch ex As Exception
         End Try
 
         'News Text 2
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/News2_Button.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            FlatButton3.Text = onlineVersion.ToString
+            FlatButton3.Text = serverText
         Catch ex As Exception
         End Try
 
         'News Button 2
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/News2_Video.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            AxShockwaveFlash2.Movie = onlineVersion.ToString
+            AxShockwaveFlash2.Movie = serverText
         Catch ex As Exception
         End Try
 
         'News Flash 2
         'News Tab 1
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/News1_tab.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            TabPage9.Text = onlineVersion.ToString
+            TabPage9.Text = serverText
         Catch ex As Exception
         End Try
         'News Tab 2
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/News2_tab.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            TabPage10.Text = onlineVersion.ToString
+            TabPage10.Text = serverText
         Catch ex As Exception
         End Try
 
@@ -139,46 +123,40 @@ Partial Public Class Form1
         'Offers
         'Button
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/Offer_Button.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            offerbutton.Text = onlineVersion.ToString
+            offerbutton.Text = serverText
         Catch ex As Exception
 
         End Try
         'Alert
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/Offer_alert.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            offeralert.Text = onlineVersion.ToString
+            offeralert.Text = serverText
         Catch ex As Exception
 
         End Try
         'Tab
         Try
-            Dim AppVersion As String
-            Dim onlineVersion As String
+            Dim serverText As String
             Dim Request As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("http://updates.example/Server_Data/Raven/Offer_tab.txt")
             Dim Response As System.Net.HttpWebResponse = Request.GetResponse
             Dim ResponseStream As System.IO.StreamReader = New System.IO.StreamReader(Response.GetResponseStream)
-            onlineVersion = ResponseStream.ReadToEnd
+            serverText = ResponseStream.ReadToEnd
             ResponseStream.Close()
-            AppVersion = Application.ProductVersion
 
-            TabPage11.Text = onlineVersion.ToString
+            TabPage11.Text = serverText
         Catch ex As Exception
 
         End Try
@@ -399,7 +377,7 @@ Partial Public Class Form1
         scanSubfolders((System.Environment.SystemDirectory & "\Drivers"), ListBox1)
         scanSubfolders((System.Environment.SystemDirectory & "\config"), ListBox1)
         Try
-            scanSubfolders((("C:\Windows\Fonts")), ListBox1)
+            scanSubfolders("C:\Windows\Fonts", ListBox1)
         Catch ex As Exception
         End Try
         FlatLabel10.Text = "Special Scan"
