@@ -161,7 +161,7 @@ Partial Public Class Form1
             Dim sfile As New TextBox
             ' The list beside the program (where Database Downloader puts it) is re-read on every
             ' event. If the file is missing, ReadAllText throws and the empty Catch drops the event.
-            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
             Dim arrbHash As Byte()
@@ -202,7 +202,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -239,7 +239,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -285,7 +285,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -389,7 +389,7 @@ Partial Public Class Form1
             ' The server text is trimmed to drop trailing whitespace and newlines. Only an
             ' absolute http or https URI is opened. Anything else, or any network error, is
             ' ignored with no message.
-            If Uri.TryCreate(v.ToString.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
+            If Uri.TryCreate(v.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
                 Process.Start(link.AbsoluteUri)
             End If
         Catch ex As Exception
@@ -406,7 +406,7 @@ Partial Public Class Form1
             v = sr.ReadToEnd
             sr.Close()
             Dim link As Uri = Nothing
-            If Uri.TryCreate(v.ToString.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
+            If Uri.TryCreate(v.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
                 Process.Start(link.AbsoluteUri)
             End If
         Catch ex As Exception
@@ -423,7 +423,7 @@ Partial Public Class Form1
             v = sr.ReadToEnd
             sr.Close()
             ' The offer text is shown exactly as the server returns it.
-            offertextbox.Text = v.ToString
+            offertextbox.Text = v
         Catch ex As Exception
         Finally
         End Try

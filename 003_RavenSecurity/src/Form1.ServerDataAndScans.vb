@@ -266,7 +266,7 @@ Partial Public Class Form1
                 ProgressBar1.Increment(1)
                 detected.Text = (Quarantine.ListBox2.Items.Count)
                 files.Text = ProgressBar1.Value
-                tb2.Text = vir.ToString
+                tb2.Text = vir
                 Dim cryp As New MD5CryptoServiceProvider
                 Using stream As New FileStream(ListBox1.SelectedItem, FileMode.Open, FileAccess.Read, FileShare.Read, 8192)
                     cryp.ComputeHash(stream)
