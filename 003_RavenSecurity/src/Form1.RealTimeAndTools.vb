@@ -33,18 +33,18 @@ Partial Public Class Form1
             ' tab switch below happen only after the last one returns.
             scanSubfolders(My.Computer.FileSystem.SpecialDirectories.AllUsersApplicationData, ListBox1)
             scanSubfolders(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, ListBox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.ProgramFiles, Listbox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Programs, Listbox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.MyDocuments, Listbox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.MyMusic, Listbox1)
-            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Temp, Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\manifeststore", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\MUI", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\Microsoft", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\Macromed", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\LogFiles", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\Drivers", Listbox1)
-            scanSubfolders(Environment.SystemDirectory & "\config", Listbox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.ProgramFiles, ListBox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Programs, ListBox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.MyDocuments, ListBox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.MyMusic, ListBox1)
+            scanSubfolders(My.Computer.FileSystem.SpecialDirectories.Temp, ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\manifeststore", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\MUI", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\Microsoft", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\Macromed", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\LogFiles", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\Drivers", ListBox1)
+            scanSubfolders(Environment.SystemDirectory & "\config", ListBox1)
             ' The system directory root is scanned last, after its listed subfolders.
             scanSubfolders(Environment.SystemDirectory, ListBox1)
 
@@ -161,7 +161,7 @@ Partial Public Class Form1
             Dim sfile As New TextBox
             ' The list beside the program (where Database Downloader puts it) is re-read on every
             ' event. If the file is missing, ReadAllText throws and the empty Catch drops the event.
-            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
             Dim arrbHash As Byte()
@@ -202,7 +202,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -239,7 +239,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -285,7 +285,7 @@ Partial Public Class Form1
             ListBox3.Items.Add(Labellastreal.Text)
             OpenFileDialog1.FileName = ""
             Dim sfile As New TextBox
-            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat").ToString
+            sfile.Text = My.Computer.FileSystem.ReadAllText(Application.StartupPath & "\viruslist.dat")
 
             Dim objFileStream As System.IO.FileStream
             Dim objMD5Hasher As New MD5CryptoServiceProvider()
@@ -385,12 +385,11 @@ Partial Public Class Form1
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
             sr.Close()
-            Dim versionNumber As String = Application.ProductVersion
             Dim link As Uri = Nothing
             ' The server text is trimmed to drop trailing whitespace and newlines. Only an
             ' absolute http or https URI is opened. Anything else, or any network error, is
             ' ignored with no message.
-            If Uri.TryCreate(v.ToString.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
+            If Uri.TryCreate(v.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
                 Process.Start(link.AbsoluteUri)
             End If
         Catch ex As Exception
@@ -406,9 +405,8 @@ Partial Public Class Form1
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
             sr.Close()
-            Dim versionNumber As String = Application.ProductVersion
             Dim link As Uri = Nothing
-            If Uri.TryCreate(v.ToString.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
+            If Uri.TryCreate(v.Trim, UriKind.Absolute, link) AndAlso (link.Scheme = Uri.UriSchemeHttp OrElse link.Scheme = Uri.UriSchemeHttps) Then
                 Process.Start(link.AbsoluteUri)
             End If
         Catch ex As Exception
@@ -424,9 +422,8 @@ Partial Public Class Form1
             Dim sr As System.IO.StreamReader = New System.IO.StreamReader(response.GetResponseStream())
             v = sr.ReadToEnd
             sr.Close()
-            Dim versionNumber As String = Application.ProductVersion
             ' The offer text is shown exactly as the server returns it.
-            offertextbox.Text = v.ToString
+            offertextbox.Text = v
         Catch ex As Exception
         Finally
         End Try
@@ -549,11 +546,11 @@ Partial Public Class Form1
             ' When the version file is missing, the button does nothing and shows no message.
             If IO.File.Exists(dirfile) Then
 
-                Using dosage As StreamReader = New StreamReader(dirfile)
+                Using versionReader As StreamReader = New StreamReader(dirfile)
 
-                    Dim from0to9 As String = dosage.ReadToEnd()
+                    Dim localVersion As String = versionReader.ReadToEnd()
 
-                    dosage.Close()
+                    versionReader.Close()
 
                     Try
                         Dim Version, v As String
@@ -563,7 +560,7 @@ Partial Public Class Form1
                         v = sr.ReadToEnd
                         sr.Close()
 
-                        Version = from0to9
+                        Version = localVersion
 
 
                         ' The versions are compared part by part as numbers ("9" before "10").
