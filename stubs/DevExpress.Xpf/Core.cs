@@ -1,5 +1,5 @@
 // Stand-in for DevExpress.Xpf.Core (DevExpress WPF core library, not served by any registry):
-// only the members that DevExpress.Xpf.DemoBase (002) calls, written from its callers.
+// only the members that DevExpress.Xpf.DemoBase calls, written from its callers.
 using System;
 using System.Collections.Generic;
 using System.Collections.ObjectModel;

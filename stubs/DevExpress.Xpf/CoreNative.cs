@@ -1,5 +1,5 @@
 // Stand-in for DevExpress.Xpf.Core.Native (tree, collection and item-generation helpers of the
-// DevExpress WPF core library): only the members that DevExpress.Xpf.DemoBase (002) calls.
+// DevExpress WPF core library): only the members that DevExpress.Xpf.DemoBase calls.
 using System;
 using System.Collections;
 using System.Collections.Specialized;

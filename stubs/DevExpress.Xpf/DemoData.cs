@@ -1,6 +1,6 @@
 // Stand-in for DevExpress.DemoData (the DevExpress demo catalogue library: products, platforms,
 // demos and their modules, plus image/link helpers), not served by any registry. Only the members
-// that DevExpress.Xpf.DemoBase (002) calls; the catalogue starts empty and is filled by the host,
+// that DevExpress.Xpf.DemoBase calls; the catalogue starts empty and is filled by the host,
 // and its nodes carry no images.
 using System;
 using System.Collections;

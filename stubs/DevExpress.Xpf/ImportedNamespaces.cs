@@ -1,4 +1,4 @@
-// Stand-in for DevExpress namespaces that 002's files import but take no member from
+// Stand-in for DevExpress namespaces that DemoBase's files import but take no member from
 // (DevExpress.Xpf.Core.WPFCompatibility, .Shortcuts, .Serialization, DevExpress.Utils.Helpers,
 // DevExpress.Data.Helpers, DevExpress.DemoData.Services, .Helpers.Localization,
 // .CodedUISupport.TestClassGenerators). A C# namespace exists only through a type, so each

@@ -1,5 +1,5 @@
 // Stand-in for DevExpress.Xpf.Core.ItemsAttachedBehaviorCore (the DevExpress item generator that
-// turns an ItemsSource into elements of a custom items control): only what 002 calls.
+// turns an ItemsSource into elements of a custom items control): only what DemoBase calls.
 using System;
 using System.Collections;
 using System.Collections.Specialized;

@@ -1,5 +1,5 @@
 // Stand-in for DevExpress.Utils (DevExpress utility library, not served by any registry):
-// only the resource helpers that DevExpress.Xpf.DemoBase (002) calls.
+// only the resource helpers that DevExpress.Xpf.DemoBase calls.
 using System;
 using System.Collections;
 using System.IO;
