@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports Raven_Security
 Imports Program = Raven_Security.My
 
-' Raven jobs 1 to 7: start, scans, detection, stop, quarantine, log and real time detection, each
+' Raven's start, scans, detection, stop, quarantine, log and real time detection, each
 ' through Form1 as the program starts it (with its server refresh) and the files it reads.
 Public Class ScanTests
     Implements IDisposable
